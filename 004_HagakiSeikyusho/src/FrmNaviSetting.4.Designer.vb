@@ -1,0 +1,4 @@
+Partial Class FrmNaviSetting
+    Inherits LibControl.CsForm
+
+End Class
