@@ -1,0 +1,17 @@
+#!/bin/bash
+# Builds the solution and runs every test under Mono and Xvfb; ends with "N passed, N failed".
+set -o pipefail
+cd "$(dirname "$0")/.."
+dotnet build HagakiSeikyusho.slnx -nologo -v q || exit 1
+export MONO_IOMAP=all
+RUNNER=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
+xvfb-run -a mono "$RUNNER" tests/bin/Debug/Tests.dll -parallel none "$@" 2>&1 | tee /tmp/xunit.out
+rc=$?
+line=$(grep -E "Total: [0-9]+" /tmp/xunit.out | tail -1)
+total=$(echo "$line" | sed -E 's/.*Total: ([0-9]+).*/\1/')
+failed=$(echo "$line" | sed -E 's/.*Failed: ([0-9]+).*/\1/')
+errors=$(echo "$line" | sed -E 's/.*Errors: ([0-9]+).*/\1/')
+skipped=$(echo "$line" | sed -E 's/.*Skipped: ([0-9]+).*/\1/')
+[ -z "$total" ] && { echo "0 passed, 1 failed"; exit 1; }
+echo "$((total - failed - skipped)) passed, $((failed + errors)) failed"
+exit $rc
