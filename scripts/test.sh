@@ -4,8 +4,10 @@ set -o pipefail
 cd "$(dirname "$0")/.."
 dotnet build HagakiSeikyusho.slnx -nologo -v q || exit 1
 export MONO_IOMAP=all
-RUNNER=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
-xvfb-run -a mono "$RUNNER" tests/bin/Debug/Tests.dll -parallel none "$@" 2>&1 | tee /tmp/xunit.out
+# The runner is copied beside the tests, so Application.StartupPath is the folder that holds
+# HagakiSeikyusho.ini and HagakiDesign\ as it does for the program.
+cp ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/* tests/bin/Debug/
+xvfb-run -a mono tests/bin/Debug/xunit.console.exe tests/bin/Debug/Tests.dll -parallel none "$@" 2>&1 | tee /tmp/xunit.out
 rc=$?
 line=$(grep -E "Total: [0-9]+" /tmp/xunit.out | tail -1)
 total=$(echo "$line" | sed -E 's/.*Total: ([0-9]+).*/\1/')
