@@ -1,7 +1,6 @@
 Imports LibCommon
 Imports System.Xml.Serialization
 
-Namespace Report
     ''' <summary>
     ''' This class extends PrinterSettings and also holds a separate PrinterSettings instance.
     ''' Nothing here copies values between the two.
@@ -111,4 +110,3 @@ Namespace Report
         End Property
 
     End Class
-End Namespace
