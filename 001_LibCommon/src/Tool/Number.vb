@@ -63,7 +63,7 @@ Public MustInherit Class Number
             If CType(arBuff(1), Integer) = 0 Then
                 sReturn = Integer.Parse(arBuff(0)).ToString("#,##0")
             Else
-                sReturn = Integer.Parse(arBuff(0)).ToString("#,##0") & "." & arBuff(1)
+                sReturn = If(arBuff(0).StartsWith("-"), "-", "") & Integer.Parse(arBuff(0).TrimStart("-"c)).ToString("#,##0") & "." & arBuff(1)
             End If
 
         End If
