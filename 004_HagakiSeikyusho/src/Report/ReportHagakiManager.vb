@@ -494,7 +494,7 @@ Public Class ReportHagakiManager
     ''' in, so divid is 5.845 in. Band 0 adds 5.845 to the bottom or right margin, and band 1 adds
     ''' it to the top or left.
     ''' </summary>
-    Private Sub SetReportSetting(ByVal rpt As DataDynamics.ActiveReports.ActiveReport, ByVal printerSetting As LibCommon.CsPrinterSettings, ByVal iMergeTotal As Integer, ByVal iMergeIdx As Integer)
+    Private Overloads Sub SetReportSetting(ByVal rpt As DataDynamics.ActiveReports.ActiveReport, ByVal printerSetting As LibCommon.CsPrinterSettings, ByVal iMergeTotal As Integer, ByVal iMergeIdx As Integer)
         ' Must run first, because it sets PaperHeight and the base margins that the band offsets
         ' add to. The printer name and settings are left unchanged.
         SetReprtPaper(rpt, printerSetting)

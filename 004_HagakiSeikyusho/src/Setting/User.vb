@@ -494,8 +494,8 @@ Namespace Setting
             Next
 
             Dim rptds As New LibCommon.Report.DsReport
-            Dim rptdtHed As Report.DsReport.HedDataTable = rptds.Hed
-            Dim rptdtTok As Report.DsReport.TokDataTable = rptds.Tok
+            Dim rptdtHed As LibCommon.Report.DsReport.HedDataTable = rptds.Hed
+            Dim rptdtTok As LibCommon.Report.DsReport.TokDataTable = rptds.Tok
             Dim keyNo As Integer = 0
             Dim cnt As Integer
             Dim tmp As String
@@ -514,7 +514,7 @@ Namespace Setting
                 ' KeyNo counts only data rows and starts at 1.
                 keyNo += 1
 
-                Dim rptrTok As Report.DsReport.TokRow = rptdtTok.NewTokRow()
+                Dim rptrTok As LibCommon.Report.DsReport.TokRow = rptdtTok.NewTokRow()
                 With rptrTok
                     ' The code and the first name are read without a -1 check, so both must be
                     ' mapped.
@@ -625,7 +625,7 @@ Namespace Setting
                     End If
                 End With
 
-                Dim rptrHed As Report.DsReport.HedRow = rptdtHed.NewHedRow()
+                Dim rptrHed As LibCommon.Report.DsReport.HedRow = rptdtHed.NewHedRow()
                 With rptrHed
                     .KeyNo = keyNo
                     ' The raw cell is used even when empty, so every source row gets a Hed row.
@@ -693,9 +693,9 @@ Namespace Setting
             End If
 
             Dim rptds As New LibCommon.Report.DsReport
-            Dim rptdtHed As Report.DsReport.HedDataTable = rptds.Hed
-            Dim rptdtTok As Report.DsReport.TokDataTable = rptds.Tok
-            Dim rptdtBody As Report.DsReport.BodyDataTable = rptds.Body
+            Dim rptdtHed As LibCommon.Report.DsReport.HedDataTable = rptds.Hed
+            Dim rptdtTok As LibCommon.Report.DsReport.TokDataTable = rptds.Tok
+            Dim rptdtBody As LibCommon.Report.DsReport.BodyDataTable = rptds.Body
             Dim dtDate As Date?
             Dim dec As Decimal
             Dim keyNo As Integer = 0
@@ -712,7 +712,7 @@ Namespace Setting
 
                 drHed = dtHed.Rows(cnt)
                 Dim errRecordList As New List(Of String)
-                Dim rptrHed As Report.DsReport.HedRow = rptdtHed.NewHedRow()
+                Dim rptrHed As LibCommon.Report.DsReport.HedRow = rptdtHed.NewHedRow()
 
                 'ヘッダーは削除
                 If cnt = 0 AndAlso _isFirstTitleHed Then
@@ -946,7 +946,7 @@ Namespace Setting
                     ' refers to it. Later invoices reuse it, and errors in its fields are reported
                     ' only on that first invoice.
                     If ((rptdtTok.Select(rptdtTok.TokCdColumn.ColumnName & "='" & rptrHed.TokCd.Replace("'", "''") & "'")).Length <= 0) Then
-                        Dim rptrTok As Report.DsReport.TokRow = rptdtTok.NewTokRow()
+                        Dim rptrTok As LibCommon.Report.DsReport.TokRow = rptdtTok.NewTokRow()
                         With rptrTok
                             ' The customer name column is read below without a -1 check, so TokNm1
                             ' must be mapped.
@@ -1086,7 +1086,7 @@ Namespace Setting
                             rptdtHed.AddHedRow(rptrHed)
                         End If
 
-                        Dim rptrBody As Report.DsReport.BodyRow = rptdtBody.NewBodyRow
+                        Dim rptrBody As LibCommon.Report.DsReport.BodyRow = rptdtBody.NewBodyRow
                         With rptrBody
                             .KeyNo = keyNo
                             ' GyoNo counts source lines for the invoice, not lines per page. It
@@ -1305,9 +1305,9 @@ Namespace Setting
             End If
 
             Dim rptds As New LibCommon.Report.DsReport
-            Dim rptdtHed As Report.DsReport.HedDataTable = rptds.Hed
-            Dim rptdtTok As Report.DsReport.TokDataTable = rptds.Tok
-            Dim rptdtBody As Report.DsReport.BodyDataTable = rptds.Body
+            Dim rptdtHed As LibCommon.Report.DsReport.HedDataTable = rptds.Hed
+            Dim rptdtTok As LibCommon.Report.DsReport.TokDataTable = rptds.Tok
+            Dim rptdtBody As LibCommon.Report.DsReport.BodyDataTable = rptds.Body
             Dim dtDate As Date?
             Dim dec As Decimal
             Dim keyNo As Integer = 0
@@ -1323,7 +1323,7 @@ Namespace Setting
 
                 drHed = dtHed.Rows(cnt)
                 Dim errRecordList As New List(Of String)
-                Dim rptrHed As Report.DsReport.HedRow = rptdtHed.NewHedRow()
+                Dim rptrHed As LibCommon.Report.DsReport.HedRow = rptdtHed.NewHedRow()
                 'ヘッダーは削除
                 If cnt = 0 AndAlso _isFirstTitleHed Then
                     Continue For
@@ -1517,7 +1517,7 @@ Namespace Setting
                     errRecordList.Add(String.Format(MsgText.Default.ErrCreateRptDataNotRelation, "請求ヘッダ情報の得意先コード", "得意先情報"))
                 Else
                     If ((rptdtTok.Select(rptdtTok.TokCdColumn.ColumnName & "='" & rptrHed.TokCd.Replace("'", "''") & "'")).Length <= 0) Then
-                        Dim rptrTok As Report.DsReport.TokRow = rptdtTok.NewTokRow()
+                        Dim rptrTok As LibCommon.Report.DsReport.TokRow = rptdtTok.NewTokRow()
                         With rptrTok
                             .TokCd = drTok(0)(_RelationTok.TokCd.SelectField).ToString
 
@@ -1656,7 +1656,7 @@ Namespace Setting
                             rptdtHed.AddHedRow(rptrHed)
                         End If
 
-                        Dim rptrBody As Report.DsReport.BodyRow = rptdtBody.NewBodyRow
+                        Dim rptrBody As LibCommon.Report.DsReport.BodyRow = rptdtBody.NewBodyRow
                         With rptrBody
                             .KeyNo = keyNo
                             .GyoNo = bodyCnt + 1
@@ -1925,9 +1925,9 @@ Namespace Setting
             End If
 
             Dim rptds As New LibCommon.Report.DsReport
-            Dim rptdtHed As Report.DsReport.HedDataTable = rptds.Hed
-            Dim rptdtTok As Report.DsReport.TokDataTable = rptds.Tok
-            Dim rptdtBody As Report.DsReport.BodyDataTable = rptds.Body
+            Dim rptdtHed As LibCommon.Report.DsReport.HedDataTable = rptds.Hed
+            Dim rptdtTok As LibCommon.Report.DsReport.TokDataTable = rptds.Tok
+            Dim rptdtBody As LibCommon.Report.DsReport.BodyDataTable = rptds.Body
             Dim dtDate As Date?
             Dim dec As Decimal
             Dim keyNo As Integer = 0
@@ -1941,7 +1941,7 @@ Namespace Setting
 
                 drHed = dtHed.Rows(cnt)
                 Dim errRecordList As New List(Of String)
-                Dim rptrHed As Report.DsReport.HedRow = rptdtHed.NewHedRow()
+                Dim rptrHed As LibCommon.Report.DsReport.HedRow = rptdtHed.NewHedRow()
                 'ヘッダーは削除
                 If cnt = 0 AndAlso _isFirstTitleHed Then
                     Continue For
@@ -2138,7 +2138,7 @@ Namespace Setting
                     errRecordList.Add(String.Format(MsgText.Default.ErrCreateRptDataNotRelation, "請求ヘッダ情報の得意先コード", "得意先情報"))
                 Else
                     If ((rptdtTok.Select(rptdtTok.TokCdColumn.ColumnName & "='" & rptrHed.TokCd.Replace("'", "''") & "'")).Length <= 0) Then
-                        Dim rptrTok As Report.DsReport.TokRow = rptdtTok.NewTokRow()
+                        Dim rptrTok As LibCommon.Report.DsReport.TokRow = rptdtTok.NewTokRow()
                         With rptrTok
                             .TokCd = drTok(0)(_RelationTok.TokCd.SelectField).ToString
 
@@ -2273,7 +2273,7 @@ Namespace Setting
                             rptdtHed.AddHedRow(rptrHed)
                         End If
 
-                        Dim rptrBody As Report.DsReport.BodyRow = rptdtBody.NewBodyRow
+                        Dim rptrBody As LibCommon.Report.DsReport.BodyRow = rptdtBody.NewBodyRow
                         With rptrBody
                             .KeyNo = keyNo
                             .GyoNo = bodyCnt + 1
@@ -2539,9 +2539,9 @@ Namespace Setting
 
 
             Dim rptds As New LibCommon.Report.DsReport
-            Dim rptdtHed As Report.DsReport.HedDataTable = rptds.Hed
-            Dim rptdtTok As Report.DsReport.TokDataTable = rptds.Tok
-            Dim rptdtBody As Report.DsReport.BodyDataTable = rptds.Body
+            Dim rptdtHed As LibCommon.Report.DsReport.HedDataTable = rptds.Hed
+            Dim rptdtTok As LibCommon.Report.DsReport.TokDataTable = rptds.Tok
+            Dim rptdtBody As LibCommon.Report.DsReport.BodyDataTable = rptds.Body
             Dim dtDate As Date?
             Dim dec As Decimal
             Dim keyNo As Integer = 0
@@ -2557,7 +2557,7 @@ Namespace Setting
 
                 drHed = dtHed.Rows(cnt)
                 Dim errRecordList As New List(Of String)
-                Dim rptrHed As Report.DsReport.HedRow = rptdtHed.NewHedRow()
+                Dim rptrHed As LibCommon.Report.DsReport.HedRow = rptdtHed.NewHedRow()
                 'ヘッダーは削除
                 If cnt = 0 AndAlso _isFirstTitleHed Then
                     Continue For
@@ -2708,7 +2708,7 @@ Namespace Setting
                     errRecordList.Add(String.Format(MsgText.Default.ErrCreateRptDataNotRelation, "請求ヘッダ情報の得意先コード", "得意先情報"))
                 Else
                     If ((rptdtTok.Select(rptdtTok.TokCdColumn.ColumnName & "='" & rptrHed.TokCd.Replace("'", "''") & "'")).Length <= 0) Then
-                        Dim rptrTok As Report.DsReport.TokRow = rptdtTok.NewTokRow()
+                        Dim rptrTok As LibCommon.Report.DsReport.TokRow = rptdtTok.NewTokRow()
                         With rptrTok
                             .TokCd = drTok(0)(_RelationTok.TokCd.SelectField).ToString
 
@@ -2838,7 +2838,7 @@ Namespace Setting
                             rptdtHed.AddHedRow(rptrHed)
                         End If
 
-                        Dim rptrBody As Report.DsReport.BodyRow = rptdtBody.NewBodyRow
+                        Dim rptrBody As LibCommon.Report.DsReport.BodyRow = rptdtBody.NewBodyRow
                         With rptrBody
                             .KeyNo = keyNo
                             .GyoNo = bodyCnt + 1
