@@ -4,6 +4,10 @@ set -o pipefail
 cd "$(dirname "$0")/.."
 dotnet build HagakiSeikyusho.slnx -nologo -v q || exit 1
 export MONO_IOMAP=all
+# User.xml and UserLogin.xml live under XDG_CONFIG_HOME in Mono: a temporary one keeps the
+# user's own settings untouched.
+export XDG_CONFIG_HOME=$(mktemp -d)
+trap 'rm -rf "$XDG_CONFIG_HOME"' EXIT
 # The runner is copied beside the tests, so Application.StartupPath is the folder that holds
 # HagakiSeikyusho.ini and HagakiDesign\ as it does for the program.
 cp ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/* tests/bin/Debug/
