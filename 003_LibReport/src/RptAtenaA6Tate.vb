@@ -26,7 +26,7 @@ Public Class RptAtenaA6Tate
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub Report_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
-        lblPostCard.Text = PostStr
+        lblPostCard.Text = ReportSetting.PostStr
         ' The file-copy stamp sits over the same top strip as the POST CARD label, so the label is
         ' hidden while the stamp is shown.
         If IsHikaePrint Then
@@ -90,15 +90,15 @@ Public Class RptAtenaA6Tate
                 '請求先名
                 SeikyuName = StringConnectCrLf(TokRow.TokNm1, TokRow.TokNm2)
                 '請求先部署
-                If IsPrintBusho1 Then Busho1 = TokRow.TokBushoNm1
-                If IsPrintBusho2 Then Busho2 = TokRow.TokBushoNm2
+                If ReportSetting.IsPrintBusho1 Then Busho1 = TokRow.TokBushoNm1
+                If ReportSetting.IsPrintBusho2 Then Busho2 = TokRow.TokBushoNm2
                 '請求先部署 2行目に組み合わせ
                 TokAtena1 = StringConnectCrLf(Busho1, Busho2)
                 '請求先役職
-                If IsPrintTantoYaku Then Atena = TokRow.TokYakuNm
+                If ReportSetting.IsPrintTantoYaku Then Atena = TokRow.TokYakuNm
 
                 '請求先担当者
-                If IsPrintTanto Then
+                If ReportSetting.IsPrintTanto Then
                     ' Title and contact are joined with a half-width space, for example "部長 山田".
                     If Atena = String.Empty Then
                         '役職がない場合、担当者のみ
@@ -126,7 +126,7 @@ Public Class RptAtenaA6Tate
                 End If
 
                 '請求先敬称
-                If IsPrintTanto And TokRow.TokTanNm <> String.Empty Then
+                If ReportSetting.IsPrintTanto And TokRow.TokTanNm <> String.Empty Then
                     UsrCoop = "様"
                 Else
                     If TokRow.TokKeisho = String.Empty Then
@@ -164,8 +164,8 @@ Public Class RptAtenaA6Tate
                 End If
                 'コメント
                 If LayoutNaiyo.RptBunruiKbn = RptBunruiType.DM Then
-                    Fields("AtenaAnnaiStr").Value = AtenaAnnaiStr_DM
-                    Select Case AtenaAnnaiStrAlignKbn_DM
+                    Fields("AtenaAnnaiStr").Value = ReportSetting.AtenaAnnaiStr_DM
+                    Select Case ReportSetting.AtenaAnnaiStrAlignKbn_DM
                         Case HorizontalTextAlignType.Right
                             lblComment.Alignment = DataDynamics.ActiveReports.TextAlignment.Right
                         Case HorizontalTextAlignType.Center
@@ -175,8 +175,8 @@ Public Class RptAtenaA6Tate
                     End Select
                 Else
                     '請求書
-                    Fields("AtenaAnnaiStr").Value = AtenaAnnaiStr_Sei
-                    Select Case AtenaAnnaiStrAlignKbn_Sei
+                    Fields("AtenaAnnaiStr").Value = ReportSetting.AtenaAnnaiStr_Sei
+                    Select Case ReportSetting.AtenaAnnaiStrAlignKbn_Sei
                         Case HorizontalTextAlignType.Right
                             lblComment.Alignment = DataDynamics.ActiveReports.TextAlignment.Right
                         Case HorizontalTextAlignType.Center
@@ -187,28 +187,28 @@ Public Class RptAtenaA6Tate
                 End If
 
                 '自社の名前
-                Fields("UsrNm").Value = ReportTool.StringConnectCrLf(UsrNm1, UsrNm2)
+                Fields("UsrNm").Value = ReportTool.StringConnectCrLf(ReportSetting.UsrNm1, ReportSetting.UsrNm2)
                 '自社の郵便番号
-                Fields("UsrYubin").Value = UsrYubin
+                Fields("UsrYubin").Value = ReportSetting.UsrYubin
                 '自社の住所
-                Fields("UsrAddr").Value = ReportTool.StringConnectCrLf(UsrAddr1, UsrAddr2)
+                Fields("UsrAddr").Value = ReportTool.StringConnectCrLf(ReportSetting.UsrAddr1, ReportSetting.UsrAddr2)
 
                 ' The prefix is added only when a number exists, so an empty value does not print
                 ' a bare "TEL ".
-                If UsrTel = String.Empty Then
+                If ReportSetting.UsrTel = String.Empty Then
                     '電話番号
                     Fields("UsrTel").Value = String.Empty
                 Else
                     '電話番号
-                    Fields("UsrTel").Value = "TEL " & UsrTel
+                    Fields("UsrTel").Value = "TEL " & ReportSetting.UsrTel
                 End If
 
-                If UsrFax = String.Empty Then
+                If ReportSetting.UsrFax = String.Empty Then
                     'FAX
                     Fields("UsrFax").Value = String.Empty
                 Else
                     'FAX
-                    Fields("UsrFax").Value = "FAX " & UsrFax
+                    Fields("UsrFax").Value = "FAX " & ReportSetting.UsrFax
                 End If
             End If
 
