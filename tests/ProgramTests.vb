@@ -205,7 +205,7 @@ Public Class ProgramTests
             Find(Of ListView)(layout, "lvNaiyo").Items("6").Selected = True
             Find(Of Button)(layout, "cmdNext").PerformClick()
 
-            Assert.Equal(New String() {MsgText.Default.ErrHagakiDirection}, answerer.Messages.ToArray())
+            Assert.Equal(New String() {"宛名面と内容面の用紙方向が異なります。"}, answerer.Messages.ToArray())
             Assert.Same(layout, CurrentStep(menu))
             Assert.False(File.Exists(HagakiSeikyusho.Setting.User.XMLPATH))
         End Using
@@ -293,7 +293,7 @@ Public Class ProgramTests
                 End Function)
                 Find(Of Button)(menu, "cmdSettingImportExport").PerformClick()
 
-                Assert.Equal(New String() {MsgText.Default.OkExport}, answerer.Messages.ToArray())
+                Assert.Equal(New String() {"設定情報のエクスポートが正常終了しました。"}, answerer.Messages.ToArray())
                 Assert.Equal(File.ReadAllBytes(HagakiSeikyusho.Setting.User.XMLPATH), File.ReadAllBytes(target))
             End Using
         Finally
@@ -319,7 +319,7 @@ Public Class ProgramTests
                 Find(Of RadioButton)(dlg, "rdoImport").Checked = True
                 Assert.Throws(Of NotSupportedException)(Sub() Find(Of Button)(dlg, "cmdNext").PerformClick())
 
-                Assert.Equal(New String() {MsgText.Default.AppReStartForSetting, MsgText.Default.OkImport}, answerer.Messages.ToArray())
+                Assert.Equal(New String() {"設定ファイルを有効にするためにアプリケーションを再起動しますが、よろしいですか？", "設定情報のインポートが正常終了しました。" & vbCrLf & "アプリケーションを再起動します。"}, answerer.Messages.ToArray())
                 Assert.Equal(3, Reload().LayoutAtena.DesignCd)
             End Using
         Finally
@@ -339,7 +339,7 @@ Public Class ProgramTests
             Dim layout As Form = CurrentStep(menu)
             ShowStep(menu, "cmdNaviDataList")
 
-            Assert.Equal(New String() {String.Format(MsgText.Default.ErrCreateRptDataRelation, "得意先情報")}, answerer.Messages.ToArray())
+            Assert.Equal(New String() {"得意先情報データの割付が正しくありません。" & vbCrLf & "読込ファイルまたは項目の割付を確認して下さい。"}, answerer.Messages.ToArray())
             Assert.Same(layout, CurrentStep(menu))
             Assert.Null(usr.ReportData)
         End Using
@@ -397,7 +397,7 @@ Public Class ProgramTests
                 Find(Of TextBox)(login, "txtPassword").Text = "password"
                 Find(Of Button)(login, "cmdLogin").PerformClick()
 
-                Assert.Equal(New String() {MsgText.Default.ErrLoginPass}, answerer.Messages.ToArray())
+                Assert.Equal(New String() {"ログインに失敗しました。メールアドレス、パスワードをご確認下さい。"}, answerer.Messages.ToArray())
                 Assert.True(login.Visible)
                 Assert.NotEqual(DialogResult.OK, login.DialogResult)
                 Assert.Null(HagakiSeikyusho.Setting.User.Instance.Customer)
@@ -407,7 +407,7 @@ Public Class ProgramTests
                     listener.Close()
                     listener = Nothing
                     Find(Of Button)(login, "cmdLogin").PerformClick()
-                    Assert.Equal(MsgText.Default.WebAccessErr, answerer.Messages.Last())
+                    Assert.Equal("通信エラーが発生しました。インターネットの接続状態をご確認後、再度、実行して下さい。", answerer.Messages.Last())
                     Assert.True(login.Visible)
                 End If
             End Using
