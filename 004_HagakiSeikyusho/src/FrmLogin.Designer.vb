@@ -86,7 +86,7 @@ Partial Class FrmLogin
         Me.cmdLogin.ForeColor = System.Drawing.Color.White
         Me.cmdLogin.Location = New System.Drawing.Point(200, 200)
         Me.cmdLogin.Name = "cmdLogin"
-        Me.cmdLogin.Size = New System.Drawing.Size(100, 30)
+        Me.cmdLogin.Size = New System.Drawing.Size(100, 34)
         Me.cmdLogin.TabIndex = 5
         Me.cmdLogin.Text = "ログイン"
         Me.cmdLogin.UseVisualStyleBackColor = False
@@ -101,7 +101,7 @@ Partial Class FrmLogin
         Me.cmdClose.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmdClose.Location = New System.Drawing.Point(306, 200)
         Me.cmdClose.Name = "cmdClose"
-        Me.cmdClose.Size = New System.Drawing.Size(74, 30)
+        Me.cmdClose.Size = New System.Drawing.Size(74, 34)
         Me.cmdClose.TabIndex = 6
         Me.cmdClose.Text = "終了"
         Me.cmdClose.UseVisualStyleBackColor = False
@@ -112,7 +112,7 @@ Partial Class FrmLogin
         Me.AutoScaleDimensions = New System.Drawing.SizeF(96.0!, 96.0!)
         Me.BackgroundImage = My.Resources.Resources.background
         Me.CancelButton = Me.cmdClose
-        Me.ClientSize = New System.Drawing.Size(400, 245)
+        Me.ClientSize = New System.Drawing.Size(400, 250)
         Me.Controls.Add(Me.picLogo)
         Me.Controls.Add(Me.lblLoginId)
         Me.Controls.Add(Me.txtLoginId)

@@ -79,9 +79,9 @@ Partial Class FrmMenu
         Me.cmdSettingImportExport.BackgroundImage = My.Resources.Resources.btn_white
         Me.cmdSettingImportExport.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.cmdSettingImportExport.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me.cmdSettingImportExport.Location = New System.Drawing.Point(740, 8)
+        Me.cmdSettingImportExport.Location = New System.Drawing.Point(740, 6)
         Me.cmdSettingImportExport.Name = "cmdSettingImportExport"
-        Me.cmdSettingImportExport.Size = New System.Drawing.Size(248, 32)
+        Me.cmdSettingImportExport.Size = New System.Drawing.Size(248, 34)
         Me.cmdSettingImportExport.TabIndex = 12
         Me.cmdSettingImportExport.TabStop = False
         Me.cmdSettingImportExport.Text = "設定のインポート/エクスポート"

@@ -21,7 +21,7 @@ Namespace My
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("http://service.example/Commercial.asmx")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:58081/Commercial.asmx")>  _
         Public ReadOnly Property HagakiSeikyusho_WsCommercial_Commercial() As String
             Get
                 Return CType(Me("HagakiSeikyusho_WsCommercial_Commercial"),String)
@@ -31,7 +31,7 @@ Namespace My
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("http://service.example/Customer.asmx")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:58081/Customer.asmx")>  _
         Public ReadOnly Property HagakiSeikyusho_WsCustomer_Customer() As String
             Get
                 Return CType(Me("HagakiSeikyusho_WsCustomer_Customer"),String)
@@ -41,7 +41,7 @@ Namespace My
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("http://service.example/Annai.asmx")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:58081/Annai.asmx")>  _
         Public ReadOnly Property HagakiSeikyusho_WsAnnai_Annai() As String
             Get
                 Return CType(Me("HagakiSeikyusho_WsAnnai_Annai"),String)
