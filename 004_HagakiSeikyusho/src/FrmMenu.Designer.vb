@@ -68,9 +68,9 @@ Partial Class FrmMenu
         'lblPrintPoint
         '
         Me.lblPrintPoint.BackColor = System.Drawing.Color.Transparent
-        Me.lblPrintPoint.Location = New System.Drawing.Point(460, 14)
+        Me.lblPrintPoint.Location = New System.Drawing.Point(440, 11)
         Me.lblPrintPoint.Name = "lblPrintPoint"
-        Me.lblPrintPoint.Size = New System.Drawing.Size(270, 20)
+        Me.lblPrintPoint.Size = New System.Drawing.Size(290, 26)
         Me.lblPrintPoint.TabIndex = 11
         Me.lblPrintPoint.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
