@@ -383,6 +383,22 @@ Public Class ProgramTests
     End Sub
 
     <Fact>
+    Public Sub LoginFormOffersTheLastLoginId()
+        HagakiSeikyusho.Setting.UserLogin.Instance.LoginId = "last@example.com"
+        HagakiSeikyusho.Setting.UserLogin.Save()
+        HagakiSeikyusho.Setting.UserLogin.Instance.LoginId = "other@example.com"
+        Try
+            HagakiSeikyusho.Setting.UserLogin.Load()
+            Using login As New FrmLogin()
+                login.Show()
+                Assert.Equal("last@example.com", Find(Of TextBox)(login, "txtLoginId").Text)
+            End Using
+        Finally
+            File.Delete(HagakiSeikyusho.Setting.UserLogin.XMLPATH)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub EverySignInIsRefusedAndTheLoginFormStays()
         Dim listener As Net.HttpListener = Nothing
         Try
