@@ -1,19 +1,20 @@
 #!/bin/bash
 # Builds the solution and runs every test under Mono and Xvfb; ends with "N passed, N failed".
 set -o pipefail
+OUT=$(mktemp)
 cd "$(dirname "$0")/.."
 dotnet build HagakiSeikyusho.slnx -nologo -v q || exit 1
 export MONO_IOMAP=all
 # User.xml and UserLogin.xml live under XDG_CONFIG_HOME in Mono: a temporary one keeps the
 # user's own settings untouched.
 export XDG_CONFIG_HOME=$(mktemp -d)
-trap 'rm -rf "$XDG_CONFIG_HOME"' EXIT
+trap 'rm -rf "$XDG_CONFIG_HOME" "$OUT"' EXIT
 # The runner is copied beside the tests, so Application.StartupPath is the folder that holds
 # HagakiSeikyusho.ini and HagakiDesign\ as it does for the program.
 cp ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/* tests/bin/Debug/
-xvfb-run -a mono tests/bin/Debug/xunit.console.exe tests/bin/Debug/Tests.dll -parallel none "$@" 2>&1 | tee /tmp/xunit.out
+xvfb-run -a mono tests/bin/Debug/xunit.console.exe tests/bin/Debug/Tests.dll -parallel none "$@" 2>&1 | tee "$OUT"
 rc=$?
-line=$(grep -E "Total: [0-9]+" /tmp/xunit.out | tail -1)
+line=$(grep -E "Total: [0-9]+" "$OUT" | tail -1)
 total=$(echo "$line" | sed -E 's/.*Total: ([0-9]+).*/\1/')
 failed=$(echo "$line" | sed -E 's/.*Failed: ([0-9]+).*/\1/')
 errors=$(echo "$line" | sed -E 's/.*Errors: ([0-9]+).*/\1/')
