@@ -1962,13 +1962,13 @@ Public Class RptHgTateSeikyuM1Pt7
         Fields("UsrNm").Value = ReportTool.StringConnectCrLf(UsrNm1, UsrNm2)
         Fields("UsrTorokuNo").Value = ReportTool.GetDspUsrTorokuNo(ReportSetting.UsrTorokuNo)
 
-        ' Kotei stretches the seal to the frame, Waku zooms it keeping proportions, and any other
+        ' Kotei zooms the seal keeping its proportions, Waku stretches it to the frame, and any other
         ' value clips it.
         If IO.File.Exists(sealPath) Then
             If ReportSetting.ImageSealZoomKbn = ImageZoomType.Kotei Then
-                picUsrMark.SizeMode = SizeModes.Stretch
-            ElseIf ReportSetting.ImageSealZoomKbn = ImageZoomType.Waku Then
                 picUsrMark.SizeMode = SizeModes.Zoom
+            ElseIf ReportSetting.ImageSealZoomKbn = ImageZoomType.Waku Then
+                picUsrMark.SizeMode = SizeModes.Stretch
             Else
                 picUsrMark.SizeMode = SizeModes.Clip
             End If

@@ -21,9 +21,9 @@ Public Class RptHgYokoPicOnly
 
                 '画像ズーム処理
                 If Me.ReportSetting.ImageZentaiZoomKbn = LibCommon.Constant.ImageZoomType.Kotei Then
-                    Me.OleObject.SizeMode = DataDynamics.ActiveReports.SizeModes.Stretch
-                ElseIf Me.ReportSetting.ImageZentaiZoomKbn = LibCommon.Constant.ImageZoomType.Waku Then
                     Me.OleObject.SizeMode = DataDynamics.ActiveReports.SizeModes.Zoom
+                ElseIf Me.ReportSetting.ImageZentaiZoomKbn = LibCommon.Constant.ImageZoomType.Waku Then
+                    Me.OleObject.SizeMode = DataDynamics.ActiveReports.SizeModes.Stretch
                 Else
                     ' Any other zoom kind clips.
                     Me.OleObject.SizeMode = DataDynamics.ActiveReports.SizeModes.Clip
@@ -35,9 +35,9 @@ Public Class RptHgYokoPicOnly
             Else
                 '画像ズーム処理
                 If Me.ReportSetting.ImageZentaiZoomKbn = LibCommon.Constant.ImageZoomType.Kotei Then
-                    Me.Picture.SizeMode = DataDynamics.ActiveReports.SizeModes.Stretch
-                ElseIf Me.ReportSetting.ImageZentaiZoomKbn = LibCommon.Constant.ImageZoomType.Waku Then
                     Me.Picture.SizeMode = DataDynamics.ActiveReports.SizeModes.Zoom
+                ElseIf Me.ReportSetting.ImageZentaiZoomKbn = LibCommon.Constant.ImageZoomType.Waku Then
+                    Me.Picture.SizeMode = DataDynamics.ActiveReports.SizeModes.Stretch
                 Else
                     Me.Picture.SizeMode = DataDynamics.ActiveReports.SizeModes.Clip
                 End If

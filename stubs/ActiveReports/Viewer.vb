@@ -40,12 +40,11 @@ Namespace DataDynamics.ActiveReports.Viewer
             Dim page As Document.Page = CurrentPage()
             If page Is Nothing Then Return
             Dim g As Graphics = e.Graphics
-            Dim sx As Single = g.DpiX * ReportViewer.Zoom, sy As Single = g.DpiY * ReportViewer.Zoom
-            AutoScrollMinSize = New Size(CInt(page.Width * sx) + 20, CInt(page.Height * sy) + 20)
-            g.TranslateTransform(AutoScrollPosition.X + 10, AutoScrollPosition.Y + 10)
-            g.ScaleTransform(sx, sy)
-            g.FillRectangle(Brushes.White, 0, 0, page.Width, page.Height)
-            page.Draw(g)
+            Dim w As Single = page.Width * g.DpiX * ReportViewer.Zoom, h As Single = page.Height * g.DpiY * ReportViewer.Zoom
+            AutoScrollMinSize = New Size(CInt(w) + 20, CInt(h) + 20)
+            Dim target As New RectangleF(AutoScrollPosition.X + 10, AutoScrollPosition.Y + 10, w, h)
+            g.FillRectangle(Brushes.White, target)
+            page.Draw(g, target)
         End Sub
     End Class
 
