@@ -198,8 +198,8 @@ Namespace DataDynamics.ActiveReports
         Public Sub CreateFrom(ByVal fileName As String)
             Try
                 _image = Image.FromFile(fileName)
-            Catch ex As OutOfMemoryException
-                ' Not an image file (GDI+ reports unknown formats this way): nothing to draw.
+            Catch ex As Exception
+                ' Not an image file (a document, say): nothing to draw.
                 _image = Nothing
             End Try
         End Sub
