@@ -415,9 +415,10 @@ Namespace Setting
                 Throw New CsException.UserException(MsgText.Default.ErrReadNoData, "請求明細情報" + vbNewLine + _BodyFilePath)
             End If
 
+            ' A file that was not read (DM, 合計請求書) does not hold the check back.
             If IsExistsTokFile AndAlso _UserData.Tables("TOK").Columns.Count = 1 Then
-                If IsExistsHedFile AndAlso _UserData.Tables("HED").Columns.Count = 1 Then
-                    If IsExistsBodyFile AndAlso _UserData.Tables("BODY").Columns.Count = 1 Then
+                If Not IsExistsHedFile OrElse _UserData.Tables("HED").Columns.Count = 1 Then
+                    If Not IsExistsBodyFile OrElse _UserData.Tables("BODY").Columns.Count = 1 Then
                         Throw New CsException.UserException(MsgText.Default.ErrReadCepalator)
                     End If
                 End If
@@ -1980,7 +1981,8 @@ Namespace Setting
                         End If
                     End If
 
-                    Dim chk As Boolean
+                    ' Reset for every row: a local declared in a loop keeps the last row's value.
+                    Dim chk As Boolean = False
 
                     If (_RelationHed.SeiShime.SelectField > -1) Then
                         tmp = drHed(_RelationHed.SeiShime.SelectField).ToString
@@ -2278,7 +2280,7 @@ Namespace Setting
                             .KeyNo = keyNo
                             .GyoNo = bodyCnt + 1
 
-                            Dim chk As Boolean
+                            Dim chk As Boolean = False
 
                             If (_RelationBody.DenDate.SelectField > -1) Then
                                 tmp = drBodys(bodyCnt)(_RelationBody.DenDate.SelectField).ToString
