@@ -495,8 +495,8 @@ Namespace Setting
             Next
 
             Dim rptds As New LibCommon.Report.DsReport
-            Dim rptdtHed As Report.DsReport.HedDataTable = rptds.Hed
-            Dim rptdtTok As Report.DsReport.TokDataTable = rptds.Tok
+            Dim rptdtHed As LibCommon.Report.DsReport.HedDataTable = rptds.Hed
+            Dim rptdtTok As LibCommon.Report.DsReport.TokDataTable = rptds.Tok
             Dim keyNo As Integer = 0
             Dim cnt As Integer
             Dim tmp As String
@@ -515,7 +515,7 @@ Namespace Setting
                 ' KeyNo counts only data rows and starts at 1.
                 keyNo += 1
 
-                Dim rptrTok As Report.DsReport.TokRow = rptdtTok.NewTokRow()
+                Dim rptrTok As LibCommon.Report.DsReport.TokRow = rptdtTok.NewTokRow()
                 With rptrTok
                     ' The code and the first name are read without a -1 check, so both must be
                     ' mapped.
@@ -626,7 +626,7 @@ Namespace Setting
                     End If
                 End With
 
-                Dim rptrHed As Report.DsReport.HedRow = rptdtHed.NewHedRow()
+                Dim rptrHed As LibCommon.Report.DsReport.HedRow = rptdtHed.NewHedRow()
                 With rptrHed
                     .KeyNo = keyNo
                     ' The raw cell is used even when empty, so every source row gets a Hed row.
@@ -694,9 +694,9 @@ Namespace Setting
             End If
 
             Dim rptds As New LibCommon.Report.DsReport
-            Dim rptdtHed As Report.DsReport.HedDataTable = rptds.Hed
-            Dim rptdtTok As Report.DsReport.TokDataTable = rptds.Tok
-            Dim rptdtBody As Report.DsReport.BodyDataTable = rptds.Body
+            Dim rptdtHed As LibCommon.Report.DsReport.HedDataTable = rptds.Hed
+            Dim rptdtTok As LibCommon.Report.DsReport.TokDataTable = rptds.Tok
+            Dim rptdtBody As LibCommon.Report.DsReport.BodyDataTable = rptds.Body
             Dim dtDate As Date?
             Dim dec As Decimal
             Dim keyNo As Integer = 0
@@ -713,7 +713,7 @@ Namespace Setting
 
                 drHed = dtHed.Rows(cnt)
                 Dim errRecordList As New List(Of String)
-                Dim rptrHed As Report.DsReport.HedRow = rptdtHed.NewHedRow()
+                Dim rptrHed As LibCommon.Report.DsReport.HedRow = rptdtHed.NewHedRow()
 
                 'ヘッダーは削除
                 If cnt = 0 AndAlso _isFirstTitleHed Then
@@ -947,7 +947,7 @@ Namespace Setting
                     ' refers to it. Later invoices reuse it, and errors in its fields are reported
                     ' only on that first invoice.
                     If ((rptdtTok.Select(rptdtTok.TokCdColumn.ColumnName & "='" & rptrHed.TokCd.Replace("'", "''") & "'")).Length <= 0) Then
-                        Dim rptrTok As Report.DsReport.TokRow = rptdtTok.NewTokRow()
+                        Dim rptrTok As LibCommon.Report.DsReport.TokRow = rptdtTok.NewTokRow()
                         With rptrTok
                             ' The customer name column is read below without a -1 check, so TokNm1
                             ' must be mapped.
@@ -1087,7 +1087,7 @@ Namespace Setting
                             rptdtHed.AddHedRow(rptrHed)
                         End If
 
-                        Dim rptrBody As Report.DsReport.BodyRow = rptdtBody.NewBodyRow
+                        Dim rptrBody As LibCommon.Report.DsReport.BodyRow = rptdtBody.NewBodyRow
                         With rptrBody
                             .KeyNo = keyNo
                             ' GyoNo counts source lines for the invoice, not lines per page. It
@@ -1306,9 +1306,9 @@ Namespace Setting
             End If
 
             Dim rptds As New LibCommon.Report.DsReport
-            Dim rptdtHed As Report.DsReport.HedDataTable = rptds.Hed
-            Dim rptdtTok As Report.DsReport.TokDataTable = rptds.Tok
-            Dim rptdtBody As Report.DsReport.BodyDataTable = rptds.Body
+            Dim rptdtHed As LibCommon.Report.DsReport.HedDataTable = rptds.Hed
+            Dim rptdtTok As LibCommon.Report.DsReport.TokDataTable = rptds.Tok
+            Dim rptdtBody As LibCommon.Report.DsReport.BodyDataTable = rptds.Body
             Dim dtDate As Date?
             Dim dec As Decimal
             Dim keyNo As Integer = 0
@@ -1324,7 +1324,7 @@ Namespace Setting
 
                 drHed = dtHed.Rows(cnt)
                 Dim errRecordList As New List(Of String)
-                Dim rptrHed As Report.DsReport.HedRow = rptdtHed.NewHedRow()
+                Dim rptrHed As LibCommon.Report.DsReport.HedRow = rptdtHed.NewHedRow()
                 'ヘッダーは削除
                 If cnt = 0 AndAlso _isFirstTitleHed Then
                     Continue For
@@ -1518,7 +1518,7 @@ Namespace Setting
                     errRecordList.Add(String.Format(MsgText.Default.ErrCreateRptDataNotRelation, "請求ヘッダ情報の得意先コード", "得意先情報"))
                 Else
                     If ((rptdtTok.Select(rptdtTok.TokCdColumn.ColumnName & "='" & rptrHed.TokCd.Replace("'", "''") & "'")).Length <= 0) Then
-                        Dim rptrTok As Report.DsReport.TokRow = rptdtTok.NewTokRow()
+                        Dim rptrTok As LibCommon.Report.DsReport.TokRow = rptdtTok.NewTokRow()
                         With rptrTok
                             .TokCd = drTok(0)(_RelationTok.TokCd.SelectField).ToString
 
@@ -1657,7 +1657,7 @@ Namespace Setting
                             rptdtHed.AddHedRow(rptrHed)
                         End If
 
-                        Dim rptrBody As Report.DsReport.BodyRow = rptdtBody.NewBodyRow
+                        Dim rptrBody As LibCommon.Report.DsReport.BodyRow = rptdtBody.NewBodyRow
                         With rptrBody
                             .KeyNo = keyNo
                             .GyoNo = bodyCnt + 1
@@ -1926,9 +1926,9 @@ Namespace Setting
             End If
 
             Dim rptds As New LibCommon.Report.DsReport
-            Dim rptdtHed As Report.DsReport.HedDataTable = rptds.Hed
-            Dim rptdtTok As Report.DsReport.TokDataTable = rptds.Tok
-            Dim rptdtBody As Report.DsReport.BodyDataTable = rptds.Body
+            Dim rptdtHed As LibCommon.Report.DsReport.HedDataTable = rptds.Hed
+            Dim rptdtTok As LibCommon.Report.DsReport.TokDataTable = rptds.Tok
+            Dim rptdtBody As LibCommon.Report.DsReport.BodyDataTable = rptds.Body
             Dim dtDate As Date?
             Dim dec As Decimal
             Dim keyNo As Integer = 0
@@ -1942,7 +1942,7 @@ Namespace Setting
 
                 drHed = dtHed.Rows(cnt)
                 Dim errRecordList As New List(Of String)
-                Dim rptrHed As Report.DsReport.HedRow = rptdtHed.NewHedRow()
+                Dim rptrHed As LibCommon.Report.DsReport.HedRow = rptdtHed.NewHedRow()
                 'ヘッダーは削除
                 If cnt = 0 AndAlso _isFirstTitleHed Then
                     Continue For
@@ -2140,7 +2140,7 @@ Namespace Setting
                     errRecordList.Add(String.Format(MsgText.Default.ErrCreateRptDataNotRelation, "請求ヘッダ情報の得意先コード", "得意先情報"))
                 Else
                     If ((rptdtTok.Select(rptdtTok.TokCdColumn.ColumnName & "='" & rptrHed.TokCd.Replace("'", "''") & "'")).Length <= 0) Then
-                        Dim rptrTok As Report.DsReport.TokRow = rptdtTok.NewTokRow()
+                        Dim rptrTok As LibCommon.Report.DsReport.TokRow = rptdtTok.NewTokRow()
                         With rptrTok
                             .TokCd = drTok(0)(_RelationTok.TokCd.SelectField).ToString
 
@@ -2275,7 +2275,7 @@ Namespace Setting
                             rptdtHed.AddHedRow(rptrHed)
                         End If
 
-                        Dim rptrBody As Report.DsReport.BodyRow = rptdtBody.NewBodyRow
+                        Dim rptrBody As LibCommon.Report.DsReport.BodyRow = rptdtBody.NewBodyRow
                         With rptrBody
                             .KeyNo = keyNo
                             .GyoNo = bodyCnt + 1
@@ -2541,9 +2541,9 @@ Namespace Setting
 
 
             Dim rptds As New LibCommon.Report.DsReport
-            Dim rptdtHed As Report.DsReport.HedDataTable = rptds.Hed
-            Dim rptdtTok As Report.DsReport.TokDataTable = rptds.Tok
-            Dim rptdtBody As Report.DsReport.BodyDataTable = rptds.Body
+            Dim rptdtHed As LibCommon.Report.DsReport.HedDataTable = rptds.Hed
+            Dim rptdtTok As LibCommon.Report.DsReport.TokDataTable = rptds.Tok
+            Dim rptdtBody As LibCommon.Report.DsReport.BodyDataTable = rptds.Body
             Dim dtDate As Date?
             Dim dec As Decimal
             Dim keyNo As Integer = 0
@@ -2559,7 +2559,7 @@ Namespace Setting
 
                 drHed = dtHed.Rows(cnt)
                 Dim errRecordList As New List(Of String)
-                Dim rptrHed As Report.DsReport.HedRow = rptdtHed.NewHedRow()
+                Dim rptrHed As LibCommon.Report.DsReport.HedRow = rptdtHed.NewHedRow()
                 'ヘッダーは削除
                 If cnt = 0 AndAlso _isFirstTitleHed Then
                     Continue For
@@ -2710,7 +2710,7 @@ Namespace Setting
                     errRecordList.Add(String.Format(MsgText.Default.ErrCreateRptDataNotRelation, "請求ヘッダ情報の得意先コード", "得意先情報"))
                 Else
                     If ((rptdtTok.Select(rptdtTok.TokCdColumn.ColumnName & "='" & rptrHed.TokCd.Replace("'", "''") & "'")).Length <= 0) Then
-                        Dim rptrTok As Report.DsReport.TokRow = rptdtTok.NewTokRow()
+                        Dim rptrTok As LibCommon.Report.DsReport.TokRow = rptdtTok.NewTokRow()
                         With rptrTok
                             .TokCd = drTok(0)(_RelationTok.TokCd.SelectField).ToString
 
@@ -2840,7 +2840,7 @@ Namespace Setting
                             rptdtHed.AddHedRow(rptrHed)
                         End If
 
-                        Dim rptrBody As Report.DsReport.BodyRow = rptdtBody.NewBodyRow
+                        Dim rptrBody As LibCommon.Report.DsReport.BodyRow = rptdtBody.NewBodyRow
                         With rptrBody
                             .KeyNo = keyNo
                             .GyoNo = bodyCnt + 1
