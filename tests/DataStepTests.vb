@@ -7,30 +7,26 @@ Imports HagakiSeikyusho.LocalConstant
 ''' <summary>
 ''' The data steps driven as a user drives them, in the main window behind the sign-in: select
 ''' data (with the Yayoi, Bugyo and PCA dialogs), the field mapping with FrmRelationDialog, and
-''' the data list. A timer answers the dialogs and message boxes the steps open.
+''' the data list. DialogAnswerer answers the dialogs and message boxes the steps open.
 ''' </summary>
 Public Class DataStepTests
     Implements IDisposable
 
     Private ReadOnly _tmp As String = Path.Combine(Path.GetTempPath(), "DataStepTests" & Guid.NewGuid().ToString("N"))
     Private ReadOnly _menu As FrmMenu
-    Private WithEvents _timer As New Timer() With {.Interval = 50}
-    ''' <summary>Texts of the message boxes shown, in order.</summary>
-    Private ReadOnly _messages As New List(Of String)
-    ''' <summary>What to do with the next modal window of each form type; used once.</summary>
+    Private ReadOnly _answerer As DialogAnswerer
+    ''' <summary>What to do with the next modal window of each form type; each used once.</summary>
     Private ReadOnly _answers As New Dictionary(Of String, Queue(Of Action(Of Form)))
-    Private ReadOnly _since As New Dictionary(Of Form, Date)
 
     Public Sub New()
         Directory.CreateDirectory(_tmp)
-        _menu = New FrmMenu(False, False)
-        _menu.Show()
-        Application.DoEvents()
-        _timer.Start()
+        StartFresh()
+        _menu = NewMenu()
+        _answerer = New DialogAnswerer(AddressOf AnswerDialog)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        _timer.Stop()
+        _answerer.Dispose()
         _menu.Close()
         _menu.Dispose()
         Application.DoEvents()
@@ -44,32 +40,23 @@ Public Class DataStepTests
         _answers(formName).Enqueue(action)
     End Sub
 
-    Private Sub _timer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles _timer.Tick
-        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-            If Not f.Visible OrElse Not f.Modal Then Continue For
-            Dim name As String = f.GetType().Name
-            If name = "MessageBoxForm" Then
-                _messages.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
-                f.Close()
-            ElseIf _answers.ContainsKey(name) AndAlso _answers(name).Count > 0 Then
-                _answers(name).Dequeue()(f)
-            ElseIf Not _since.ContainsKey(f) Then
-                _since(f) = Now
-            ElseIf (Now - _since(f)).TotalSeconds > 5 Then
-                ' Nothing answers it: close it so the test fails instead of hanging.
-                _messages.Add("unanswered " & name)
-                f.Close()
-            End If
-        Next
-    End Sub
-
-    Private Shared Function Find(Of T As Control)(ByVal parent As Control, ByVal name As String) As T
-        Return DirectCast(parent.Controls.Find(name, True).Single(), T)
+    Private Function AnswerDialog(ByVal f As Form) As Boolean
+        Dim queue As Queue(Of Action(Of Form)) = Nothing
+        If Not _answers.TryGetValue(f.GetType().Name, queue) OrElse queue.Count = 0 Then Return False
+        queue.Dequeue()(f)
+        Return True
     End Function
+
+    ''' <summary>Texts of the message boxes shown, in order.</summary>
+    Private ReadOnly Property Messages() As String()
+        Get
+            Return _answerer.Messages.ToArray()
+        End Get
+    End Property
 
     ''' <summary>The step form the main window shows now.</summary>
     Private Function StepForm() As Form
-        Return Find(Of Panel)(_menu, "pnlNavi").Controls.OfType(Of Form)().Single()
+        Return CurrentStep(_menu)
     End Function
 
     Private Sub Click(ByVal name As String)
@@ -96,8 +83,7 @@ Public Class DataStepTests
 
     ''' <summary>Opens the select data step and fills it in as the user does.</summary>
     Private Sub SelectData(ByVal sys As String, ByVal fileType As String, ByVal dir As String, ByVal ext As String)
-        _menu.ShowNaviForm(Find(Of LibControl.CsButton)(_menu, "cmdNaviSelectData"), True)
-        Application.DoEvents()
+        ShowStep(_menu, "cmdNaviSelectData")
         Dim frm As Form = StepForm()
         Find(Of RadioButton)(frm, "rdoSysTyp_" & sys).Checked = True
         Find(Of RadioButton)(frm, "rdoFileTyp_" & fileType).Checked = True
@@ -149,7 +135,7 @@ Public Class DataStepTests
                                                  End Sub)
         Click("cmdNext")
 
-        Assert.Empty(_messages)
+        Assert.Empty(Messages)
         Assert.Equal("FrmNaviDataList", StepForm().Name)
         Dim rows As String() = ListRows()
         Assert.Equal(first, rows(0))
@@ -197,7 +183,7 @@ Public Class DataStepTests
         Assert.Equal("今回請求額|9|19600", String.Join("|", konSeiKin.Cells(3).Value, konSeiKin.Cells(4).Value, konSeiKin.Cells(5).Value))
         Click("cmdNext")
 
-        Assert.Empty(_messages)
+        Assert.Empty(Messages)
         Assert.True(u.IsFirstTitleTok AndAlso u.IsFirstTitleHed AndAlso u.IsFirstTitleBody)
         Assert.Equal(New String() {
             "True|1|株式会社青空  |5001|3|19,600|",
@@ -223,7 +209,7 @@ Public Class DataStepTests
         MapField("grdTok", "住所２", 4)
         Click("cmdNext")
 
-        Assert.Empty(_messages)
+        Assert.Empty(Messages)
         Assert.Equal(New String() {
             "True|1|渡辺六子  ||||",
             "True|2|山本七海  ||||",
@@ -250,7 +236,7 @@ Public Class DataStepTests
         Answer("FrmSettingForYayoiDialog", Sub(f) Find(Of Button)(f, "cmdNext").PerformClick())
         Click("cmdNext")
 
-        Assert.Equal(New String() {message}, _messages.ToArray())
+        Assert.Equal(New String() {message}, Messages)
         Assert.Equal("FrmNaviSelectData", StepForm().Name)
     End Sub
 
@@ -275,7 +261,7 @@ Public Class DataStepTests
         Find(Of RadioButton)(StepForm(), "rdoViewAll").Checked = True
         ClickLink("lnkCheckOff")
         Click("cmdNext")
-        Assert.Equal(New String() {"出力データがありません。"}, _messages.ToArray())
+        Assert.Equal(New String() {"出力データがありません。"}, Messages)
         Assert.Equal("FrmNaviDataList", StepForm().Name)
     End Sub
 

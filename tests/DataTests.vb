@@ -103,6 +103,10 @@ Public Class DataTests
         Return v.ToString()
     End Function
 
+    Private Shared Function Heds(ByVal ds As LibCommon.Report.DsReport) As IEnumerable(Of LibCommon.Report.DsReport.HedRow)
+        Return ds.Hed.Rows.Cast(Of LibCommon.Report.DsReport.HedRow)()
+    End Function
+
     ''' <summary>The rows of a table as "a|b|c" lines of the named columns.</summary>
     Friend Shared Function Lines(ByVal tbl As DataTable, ByVal cols As String) As String()
         Return tbl.Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", cols.Split(","c).Select(Function(c) Text(r(c))))).ToArray()
@@ -294,8 +298,8 @@ Public Class DataTests
         u.Pca_SeiShimeDate = New Date(y, m, d)
         Dim ds As LibCommon.Report.DsReport = Build(u)
 
-        Assert.Equal(New String() {"1", "2", "3"}, ds.Hed.Select(Function(h) h.SeikyuNo).ToArray())
-        Assert.All(ds.Hed, Sub(h) Assert.Equal(New Date(y, m, d), h.SeiShime))
+        Assert.Equal(New String() {"1", "2", "3"}, Heds(ds).Select(Function(h) h.SeikyuNo).ToArray())
+        Assert.All(Heds(ds), Sub(h) Assert.Equal(New Date(y, m, d), h.SeiShime))
     End Sub
 
     ''' <summary>
@@ -341,7 +345,7 @@ Public Class DataTests
         If flag <> "" Then CallByName(u.ReportSetting, flag, CallType.Set, True)
         Dim ds As LibCommon.Report.DsReport = Build(u)
 
-        Assert.Equal(expected, String.Join(",", ds.Hed.Select(Function(h) h.TokCd & ":" & h.GetBodyRows().Length)))
+        Assert.Equal(expected, String.Join(",", Heds(ds).Select(Function(h) h.TokCd & ":" & h.GetBodyRows().Length)))
     End Sub
 
     ''' <summary>
