@@ -85,7 +85,9 @@ Public Class DataStepTests
     Private Sub SelectData(ByVal sys As String, ByVal fileType As String, ByVal dir As String, ByVal ext As String)
         ShowStep(_menu, "cmdNaviSelectData")
         Dim frm As Form = StepForm()
-        Find(Of RadioButton)(frm, "rdoSysTyp_" & sys).Checked = True
+        Dim rdoSys As RadioButton = Find(Of RadioButton)(frm, "rdoSysTyp_" & sys)
+        Assert.True(rdoSys.Visible)
+        rdoSys.Checked = True
         Find(Of RadioButton)(frm, "rdoFileTyp_" & fileType).Checked = True
         For Each name As String In New String() {"Tok", "Hed", "Body"}
             Dim txt As TextBox = Find(Of TextBox)(frm, "txt" & name & "File")

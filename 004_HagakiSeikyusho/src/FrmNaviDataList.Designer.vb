@@ -65,7 +65,9 @@ Partial Class FrmNaviDataList
         DataGridViewCellStyle1.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle1.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.grdList.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle1
-        Me.grdList.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        ' Mono draws no cell text taller than its row; the CJK fallback font needs 28 px.
+        Me.grdList.ColumnHeadersHeight = 28
+        Me.grdList.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
         Me.grdList.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.gcPrint, Me.gcKeyNo, Me.gcTokNm, Me.gcSeikyuNo, Me.gcBodyCount, Me.gcSeikyuKin, Me.gcError})
         DataGridViewCellStyle6.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle6.BackColor = System.Drawing.SystemColors.Window
@@ -78,7 +80,7 @@ Partial Class FrmNaviDataList
         Me.grdList.Location = New System.Drawing.Point(24, 139)
         Me.grdList.Name = "grdList"
         Me.grdList.RowHeadersVisible = False
-        Me.grdList.RowTemplate.Height = 21
+        Me.grdList.RowTemplate.Height = 28
         Me.grdList.Size = New System.Drawing.Size(948, 424)
         Me.grdList.TabIndex = 5
         '

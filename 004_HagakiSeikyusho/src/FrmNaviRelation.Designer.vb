@@ -207,7 +207,9 @@ Partial Class FrmNaviRelation
         DataGridViewCellStyle1.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle1.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.grdTok.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle1
-        Me.grdTok.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        ' Mono draws no cell text taller than its row; the CJK fallback font needs 28 px.
+        Me.grdTok.ColumnHeadersHeight = 28
+        Me.grdTok.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
         Me.grdTok.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewImageColumn3, Me.DataGridViewTextBoxColumn9, Me.DataGridViewTextBoxColumn10, Me.DataGridViewLinkColumn3, Me.DataGridViewTextBoxColumn11, Me.DataGridViewTextBoxColumn12})
         DataGridViewCellStyle10.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle10.BackColor = System.Drawing.SystemColors.Window
@@ -220,7 +222,7 @@ Partial Class FrmNaviRelation
         Me.grdTok.Location = New System.Drawing.Point(16, 36)
         Me.grdTok.Name = "grdTok"
         Me.grdTok.RowHeadersVisible = False
-        Me.grdTok.RowTemplate.Height = 21
+        Me.grdTok.RowTemplate.Height = 28
         Me.grdTok.Size = New System.Drawing.Size(910, 403)
         Me.grdTok.TabIndex = 1
         '
@@ -374,7 +376,9 @@ Partial Class FrmNaviRelation
         DataGridViewCellStyle8.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle8.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.grdHed.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle8
-        Me.grdHed.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        ' Mono draws no cell text taller than its row; the CJK fallback font needs 28 px.
+        Me.grdHed.ColumnHeadersHeight = 28
+        Me.grdHed.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
         Me.grdHed.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewImageColumn1, Me.DataGridViewTextBoxColumn1, Me.DataGridViewTextBoxColumn2, Me.DataGridViewLinkColumn1, Me.DataGridViewTextBoxColumn3, Me.DataGridViewTextBoxColumn4})
         DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle2.BackColor = System.Drawing.SystemColors.Window
@@ -387,7 +391,7 @@ Partial Class FrmNaviRelation
         Me.grdHed.Location = New System.Drawing.Point(16, 36)
         Me.grdHed.Name = "grdHed"
         Me.grdHed.RowHeadersVisible = False
-        Me.grdHed.RowTemplate.Height = 21
+        Me.grdHed.RowTemplate.Height = 28
         Me.grdHed.Size = New System.Drawing.Size(910, 403)
         Me.grdHed.TabIndex = 1
         '
@@ -541,7 +545,9 @@ Partial Class FrmNaviRelation
         DataGridViewCellStyle13.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle13.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.grdBody.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle13
-        Me.grdBody.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        ' Mono draws no cell text taller than its row; the CJK fallback font needs 28 px.
+        Me.grdBody.ColumnHeadersHeight = 28
+        Me.grdBody.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
         Me.grdBody.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewImageColumn2, Me.DataGridViewTextBoxColumn5, Me.DataGridViewTextBoxColumn6, Me.DataGridViewLinkColumn2, Me.DataGridViewTextBoxColumn7, Me.DataGridViewTextBoxColumn8})
         DataGridViewCellStyle14.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle14.BackColor = System.Drawing.SystemColors.Window
@@ -554,7 +560,7 @@ Partial Class FrmNaviRelation
         Me.grdBody.Location = New System.Drawing.Point(16, 36)
         Me.grdBody.Name = "grdBody"
         Me.grdBody.RowHeadersVisible = False
-        Me.grdBody.RowTemplate.Height = 21
+        Me.grdBody.RowTemplate.Height = 28
         Me.grdBody.Size = New System.Drawing.Size(910, 403)
         Me.grdBody.TabIndex = 1
         '

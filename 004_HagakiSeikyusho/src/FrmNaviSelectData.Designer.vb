@@ -165,7 +165,6 @@ Partial Class FrmNaviSelectData
         Me.rdoSysTyp_Bugyo.TabStop = True
         Me.rdoSysTyp_Bugyo.Text = "商奉行"
         Me.rdoSysTyp_Bugyo.UseVisualStyleBackColor = True
-        Me.rdoSysTyp_Bugyo.Visible = False
         '
         'grpSysTyp
         '
@@ -203,7 +202,6 @@ Partial Class FrmNaviSelectData
         Me.rdoSysTyp_Pca.TabStop = True
         Me.rdoSysTyp_Pca.Text = "PCA商魂"
         Me.rdoSysTyp_Pca.UseVisualStyleBackColor = True
-        Me.rdoSysTyp_Pca.Visible = False
         '
         'pnlSeparator
         '

@@ -68,7 +68,9 @@ Partial Class FrmRelationDialog
         DataGridViewCellStyle1.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle1.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.grdField.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle1
-        Me.grdField.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        ' Mono draws no cell text taller than its row; the CJK fallback font needs 28 px.
+        Me.grdField.ColumnHeadersHeight = 28
+        Me.grdField.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
         Me.grdField.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.gcNo, Me.gcTitle, Me.gcData})
         DataGridViewCellStyle3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle3.BackColor = System.Drawing.SystemColors.Window
@@ -83,7 +85,7 @@ Partial Class FrmRelationDialog
         Me.grdField.Name = "grdField"
         Me.grdField.ReadOnly = True
         Me.grdField.RowHeadersVisible = False
-        Me.grdField.RowTemplate.Height = 21
+        Me.grdField.RowTemplate.Height = 28
         Me.grdField.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.grdField.Size = New System.Drawing.Size(452, 300)
         Me.grdField.TabIndex = 2
