@@ -9,6 +9,9 @@ if [ ! -f "$BIN/HagakiSeikyusho.exe" ] || [ ! -f "$STUB" ]; then
   dotnet build HagakiSeikyusho.slnx -nologo -v q || exit 1
 fi
 export MONO_IOMAP=all
+# The program is written for Japanese Windows: its Asc/Shift-JIS code (the postal barcode) needs
+# the Japanese locale, code page 932.
+export LANG=ja_JP.UTF-8
 # A stand-in already answering on the port is used as it is.
 if ! (echo > /dev/tcp/127.0.0.1/58081) 2>/dev/null; then
   mono "$STUB" &
