@@ -111,7 +111,7 @@ Public Class FrmPrintDialog
     ''' <summary>
     ''' 画面の選択内容をプリンタ設定に入れる。プリンタが選んだ用紙を持たないときは False。
     ''' </summary>
-    Private Function SetPrinterSettings(ByVal ps As Report.CsPrinterSettings) As Boolean
+    Private Function SetPrinterSettings(ByVal ps As LibCommon.CsPrinterSettings) As Boolean
         ps.PrinterName = CStr(cboPrinter.SelectedItem)
 
         '用紙
@@ -145,11 +145,11 @@ Public Class FrmPrintDialog
 
         '印刷面
         If rdoAtena.Checked Then
-            ps.PrintKind = Report.CsPrinterSettings.PrintKindType.Atena
+            ps.PrintKind = LibCommon.CsPrinterSettings.PrintKindType.Atena
         ElseIf rdoNaiyo.Checked Then
-            ps.PrintKind = Report.CsPrinterSettings.PrintKindType.Naiyo
+            ps.PrintKind = LibCommon.CsPrinterSettings.PrintKindType.Naiyo
         Else
-            ps.PrintKind = Report.CsPrinterSettings.PrintKindType.Both
+            ps.PrintKind = LibCommon.CsPrinterSettings.PrintKindType.Both
         End If
 
         '印刷位置の調整（mm）
