@@ -35,7 +35,7 @@ Public Class PrintTests
     <InlineData("rdoAll", 0, 0, "rdoBoth", 0, False, 0, 4, 3, 1, False)>
     <InlineData("rdoCurrent", 0, 0, "rdoAtena", 1, False, 2, 2, 1, 4, True)>
     <InlineData("rdoRange", 4, 2, "rdoNaiyo", 1, False, 1, 3, 2, 4, True)>
-    <InlineData("rdoAll", 0, 0, "", 0, True, 0, 0, 3, 1, False)>
+    <InlineData("", 0, 0, "", 0, True, 0, 0, 3, 1, False)>
     Public Sub OutputClickCarriesTheChoicesIntoPrinterSettings(ByVal range As String, ByVal from As Integer, ByVal [to] As Integer,
             ByVal side As String, ByVal paperIndex As Integer, ByVal isTestPrint As Boolean,
             ByVal startIndex As Integer, ByVal endIndex As Integer, ByVal kind As Integer, ByVal paperCd As Integer, ByVal landscape As Boolean)
