@@ -165,7 +165,6 @@ Partial Class FrmPrintDialog
         Me.nudFrom.Name = "nudFrom"
         Me.nudFrom.Size = New System.Drawing.Size(80, 22)
         Me.nudFrom.TabIndex = 3
-        Me.nudFrom.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.nudFrom.Value = New Decimal(New Integer() {1, 0, 0, 0})
         '
         'lblKara
@@ -185,7 +184,6 @@ Partial Class FrmPrintDialog
         Me.nudTo.Name = "nudTo"
         Me.nudTo.Size = New System.Drawing.Size(80, 22)
         Me.nudTo.TabIndex = 5
-        Me.nudTo.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.nudTo.Value = New Decimal(New Integer() {1, 0, 0, 0})
         '
         'lblCount
@@ -284,7 +282,6 @@ Partial Class FrmPrintDialog
         Me.nudOffsetX.Name = "nudOffsetX"
         Me.nudOffsetX.Size = New System.Drawing.Size(67, 22)
         Me.nudOffsetX.TabIndex = 1
-        Me.nudOffsetX.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'lblOffsetY
         '
@@ -304,7 +301,6 @@ Partial Class FrmPrintDialog
         Me.nudOffsetY.Name = "nudOffsetY"
         Me.nudOffsetY.Size = New System.Drawing.Size(67, 22)
         Me.nudOffsetY.TabIndex = 3
-        Me.nudOffsetY.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'pnlButton
         '
