@@ -1,6 +1,8 @@
+Imports System.Text.RegularExpressions
 Imports HagakiSeikyusho
 Imports LibCommon
 Imports LibCommon.Report
+Imports DataDynamics.ActiveReports
 
 ''' <summary>
 ''' The print dialog, the postcard printing handler (A5 one a page, A4 two a sheet, test print one
@@ -27,7 +29,15 @@ Public Class PrintTests
         End If
         If side <> "" Then Find(Of RadioButton)(f, side).Checked = True
         Find(Of ComboBox)(f, "cboPaper").SelectedIndex = paperIndex
-        f.BeginInvoke(New MethodInvoker(AddressOf Find(Of Button)(f, button).PerformClick))
+        ' A dialog the click leaves open (the handler failed) is cancelled, so the test fails
+        ' instead of waiting for it.
+        f.BeginInvoke(New MethodInvoker(Sub()
+                                            Try
+                                                Find(Of Button)(f, button).PerformClick()
+                                            Finally
+                                                If f.DialogResult = DialogResult.None Then f.DialogResult = DialogResult.Cancel
+                                            End Try
+                                        End Sub))
         Return True
     End Function
 
@@ -95,6 +105,125 @@ Public Class PrintTests
             Assert.Equal(If(outputKbn < 0, New Integer() {}, New Integer() {outputKbn}), kinds.ToArray())
             ' Without the range (the left-out list) the dialog hides the range and the side.
             Assert.False(rangeShown)
+        End Using
+    End Sub
+
+    ''' <summary>Print data of count cards; card k is for customer "得意先k".</summary>
+    Private Shared Function MakeData(ByVal count As Integer) As DsReport
+        Dim ds As DsReport = DsReport.CreateDumyData(3)
+        For k As Integer = 3 To count
+            Dim tok As DsReport.TokRow = ds.Tok.NewTokRow()
+            tok.ItemArray = ds.Tok(0).ItemArray
+            tok.TokCd = k.ToString()
+            ds.Tok.AddTokRow(tok)
+            Dim hed As DsReport.HedRow = ds.Hed.NewHedRow()
+            hed.ItemArray = ds.Hed(0).ItemArray
+            hed.KeyNo = k
+            hed.TokCd = k.ToString()
+            ds.Hed.AddHedRow(hed)
+            For Each body As DsReport.BodyRow In ds.Body.Rows.Cast(Of DsReport.BodyRow)().Where(Function(b) b.KeyNo = 1).ToArray()
+                Dim copy As DsReport.BodyRow = ds.Body.NewBodyRow()
+                copy.ItemArray = body.ItemArray
+                copy.KeyNo = k
+                ds.Body.AddBodyRow(copy)
+            Next
+        Next
+        For Each tok As DsReport.TokRow In ds.Tok
+            tok.TokNm1 = "得意先" & tok.TokCd
+        Next
+        ds.AcceptChanges()
+        Return ds
+    End Function
+
+    ''' <summary>The cards (customer numbers) drawn on a page, as "2,3".</summary>
+    Private Shared Function Cards(ByVal page As Document.Page) As String
+        Return String.Join(",", page.Items.OfType(Of Document.PageText)().
+            SelectMany(Function(t) Regex.Matches(t.Text, "得意先(\d+)").Cast(Of Match)().Select(Function(m) m.Groups(1).Value)).
+            Distinct().OrderBy(Function(c) c))
+    End Function
+
+    Private Shared Function Cards(ByVal doc As Document.Document) As String
+        Return String.Join("|", doc.Pages.Select(Function(p) Cards(p)))
+    End Function
+
+    ''' <summary>
+    ''' The handler's pages for a range, side and paper (A4縦 or A5横 for the upright designs),
+    ''' through Preview: one card a page on A5, two a sheet on A4 (address sheet, then content
+    ''' sheet), and only the first card for the test print.
+    ''' </summary>
+    <Theory>
+    <InlineData(1, "rdoRange", 2, 4, "rdoBoth", False, "2|2|3|3|4|4", 5.84)>
+    <InlineData(1, "rdoRange", 2, 4, "rdoNaiyo", False, "2|3|4", 5.84)>
+    <InlineData(0, "rdoRange", 2, 4, "rdoBoth", False, "2,3|2,3|4|4", 11.69)>
+    <InlineData(0, "rdoAll", 0, 0, "rdoAtena", False, "1,2|3,4|5", 11.69)>
+    <InlineData(0, "rdoCurrent", 0, 0, "rdoBoth", False, "3|3", 11.69)>
+    <InlineData(1, "", 0, 0, "", True, "1|1", 5.84)>
+    <InlineData(0, "", 0, 0, "", True, "1|1", 11.69)>
+    Public Sub HandlerMakesOneCardAPageOnA5AndTwoASheetOnA4(ByVal paperIndex As Integer, ByVal range As String, ByVal from As Integer, ByVal [to] As Integer,
+                                                           ByVal side As String, ByVal isTestPrint As Boolean, ByVal expected As String, ByVal pageHeight As Single)
+        ChooseDesigns(1, 1)
+        Dim usr As HagakiSeikyusho.Setting.User = HagakiSeikyusho.Setting.User.Instance
+        usr.ReportSetting = New ReportSetting()
+        Dim mng As New Report.ReportHagakiManager With {
+            .ReportSetting = usr.ReportSetting, .TestPrint = isTestPrint, .PrintData = MakeData(5), .CurrentPrintDataIndex = If(isTestPrint, -1, 2)}
+        Dim pages As String = Nothing
+        Dim heights As New List(Of Single)
+        Using answerer As New DialogAnswerer(
+                Function(f)
+                    If f.GetType().Name = "FrmPreview" Then
+                        Dim doc As Document.Document = Find(Of Viewer.Viewer)(f, "Viewer1").Document
+                        pages = Cards(doc)
+                        heights.AddRange(doc.Pages.Select(Function(p) p.Height))
+                        f.Close()
+                        Return True
+                    End If
+                    Return Answer(f, range, from, [to], side, paperIndex, "cmdPreview")
+                End Function)
+            Assert.True(mng.Print(usr.LayoutAtena, usr.LayoutNaiyo, True))
+            Assert.Empty(answerer.Messages)
+        End Using
+        Assert.Equal(expected, pages)
+        Assert.All(heights, Sub(h) Assert.Equal(pageHeight, h, 2))
+    End Sub
+
+    ''' <summary>
+    ''' The postcard view: first, previous, next, last and a typed page (clamped to the cards; text
+    ''' that is no number puts the current page back) show that card on both sides.
+    ''' </summary>
+    <Theory>
+    <InlineData("cmdNext", "2/5", "2")>
+    <InlineData("cmdLast", "5/5", "5")>
+    <InlineData("cmdLast btnPrev", "4/5", "4")>
+    <InlineData("cmdNext cmdNext btnFirst", "1/5", "1")>
+    <InlineData("btnPrev", "1/5", "1")>
+    <InlineData("cmdLast cmdNext", "5/5", "5")>
+    <InlineData("=3", "3/5", "3")>
+    <InlineData("=9", "5/5", "5")>
+    <InlineData("=0", "1/5", "1")>
+    <InlineData("cmdNext =abc", "2/5", "2")>
+    Public Sub PostcardViewPagesThroughTheCards(ByVal clicks As String, ByVal pageText As String, ByVal card As String)
+        ChooseDesigns(1, 1)
+        HagakiSeikyusho.Setting.User.Instance.ReportSetting = New ReportSetting()
+        HagakiSeikyusho.Setting.User.Instance.ReportData = MakeData(5)
+        Using frm As New FrmNaviHagakiDisp()
+            frm.Show()
+            Application.DoEvents()
+            Dim bar As ToolStrip = Find(Of ToolStrip)(frm, "ToolStrip1")
+            Dim page As ToolStripTextBox = DirectCast(bar.Items("txtPage"), ToolStripTextBox)
+            Assert.Equal("1/5", page.Text.Replace(" ", ""))
+            For Each click As String In clicks.Split(" "c)
+                If click.StartsWith("=") Then
+                    page.Text = click.Substring(1)
+                    GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
+                        Invoke(page.TextBox, New Object() {New KeyEventArgs(Keys.Enter)})
+                Else
+                    bar.Items(click).PerformClick()
+                End If
+            Next
+
+            Assert.Equal(pageText, page.Text.Replace(" ", ""))
+            Assert.Equal(card, Cards(Find(Of Viewer.Viewer)(frm, "viwAtena").Document))
+            Assert.Equal(card, Cards(Find(Of Viewer.Viewer)(frm, "viwNaiyo").Document))
         End Using
     End Sub
 
