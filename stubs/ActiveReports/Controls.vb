@@ -148,7 +148,7 @@ Namespace DataDynamics.ActiveReports
 
         Friend Overrides Sub Render(ByVal page As Page, ByVal x As Single, ByVal y As Single, ByVal report As ActiveReport)
             Dim line As Color = If(LineStyle = LineStyle.Transparent, Color.Transparent, LineColor)
-            page.Items.Add(New PageRect(Bounds(x, y), line, LineWeight, LineStyle, BackColor, Style,
+            page.Items.Add(New PageRect(Bounds(x, y), line, LineWeight, LineStyle, BackColor,
                                         If(Style = ShapeType.RoundRect, RoundingRadius, 0!)))
         End Sub
     End Class
@@ -286,7 +286,7 @@ Namespace DataDynamics.ActiveReports
 
         Friend Overrides Sub RenderSpan(ByVal page As Page, ByVal x As Single, ByVal top As Single, ByVal bottom As Single)
             page.Items.Add(New PageRect(RectangleF.FromLTRB(x + Left, top, x + Right, bottom), LineColor, LineWeight,
-                                        LineStyle.Solid, Color.Transparent, ShapeType.Rectangle, 0!))
+                                        LineStyle.Solid, Color.Transparent, 0!))
         End Sub
     End Class
 
@@ -304,9 +304,6 @@ Namespace DataDynamics.ActiveReports
     Public Enum LineStyle
         Transparent
         Solid
-        Dash
-        Dot
-        DashDot
         DashDotDot
     End Enum
 
@@ -318,7 +315,6 @@ Namespace DataDynamics.ActiveReports
 
     Public Enum ShapeType
         Rectangle
-        Ellipse
         RoundRect
     End Enum
 
@@ -337,9 +333,7 @@ Namespace DataDynamics.ActiveReports
 
     Public Enum PictureAlignment
         TopLeft
-        TopRight
         Center
-        BottomLeft
         BottomRight
     End Enum
 

@@ -96,7 +96,7 @@ Namespace DataDynamics.ActiveReports
             If _pageHeader IsNot Nothing Then Place(_pageHeader, _y)
             If _groupsOpen Then
                 For Each gh As GroupHeader In _groupHeaders
-                    If gh.RepeatStyle = RepeatStyle.OnPageIncludeNoDetail OrElse gh.RepeatStyle = RepeatStyle.OnPage OrElse gh.RepeatStyle = RepeatStyle.All Then Place(gh, _y)
+                    If gh.RepeatStyle = RepeatStyle.OnPageIncludeNoDetail Then Place(gh, _y)
                 Next
             End If
         End Sub

@@ -79,17 +79,12 @@ Namespace DataDynamics.ActiveReports
 
     Public Enum RepeatStyle
         None
-        OnPage
-        OnColumn
         OnPageIncludeNoDetail
-        All
     End Enum
 
     Public Enum NewPage
         None
         Before
-        After
-        BeforeAfter
     End Enum
 
 End Namespace
