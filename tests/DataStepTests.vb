@@ -195,8 +195,9 @@ Public Class DataStepTests
     End Sub
 
     ''' <summary>
-    ''' A DM design reads only the customer file: the mapping step has the customer tab alone, and
-    ''' the list shows one card per customer without invoice number or amount.
+    ''' A DM design reads only the customer file: the mapping step has the customer tab alone,
+    ''' named with the DM customer file, and the list shows one card per customer without invoice
+    ''' number or amount.
     ''' </summary>
     <Fact>
     Public Sub Dm_CustomersOnly_ListsOneCardEach()
@@ -205,6 +206,7 @@ Public Class DataStepTests
         Assert.False(Find(Of TextBox)(StepForm(), "txtHedFile").Enabled)
         Click("cmdNext")
         Assert.Equal(1, Find(Of TabControl)(StepForm(), "TabControl1").TabPages.Count)
+        Assert.Equal("得意先ファイル: " & Path.Combine(DataTests.Sample("dm"), "tok.csv"), Find(Of Label)(StepForm(), "lblTokFile").Text)
 
         MapField("grdTok", "得意先コード", 0, True)
         MapField("grdTok", "得意先名１", 1)

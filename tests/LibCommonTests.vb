@@ -515,7 +515,8 @@ Public Class ReportSettingTests
 
     ''' <summary>
     ''' A new setting, saved and read back, can be printed from: fill characters, alignment, year
-    ''' and zoom kinds are set, and the empty colours read as Color.Empty.
+    ''' and zoom kinds are set, the empty colours read as Color.Empty, and the headings are the
+    ''' settings form's initial ones.
     ''' </summary>
     <Fact>
     Public Sub NewSettingCanBePrintedFrom()
@@ -527,5 +528,9 @@ Public Class ReportSettingTests
         Assert.True(r.PrnYearKbn = PrnYearType.SeirekiYear4)
         Assert.True(r.ImageSealZoomKbn = ImageZoomType.Kotei)
         Assert.Equal(Color.Empty, ColorTranslator.FromHtml(r.HeaderBackColorStr))
+        Assert.Equal("日付 伝票No 商品 数量 単位 単価 金額 今回御請求額",
+                     String.Join(" ", r.MeiTitleDate, r.MeiTitleDenNo, r.MeiTitleHinNm, r.MeiTitleSuu, r.MeiTitleTani, r.MeiTitleTanka, r.MeiTitleUriage, r.TitleOnlyKonSeiKin))
+        Assert.Equal("前回請求額 御入金額 調整額 繰越金額 御買上額 内消費税額 今回御請求額",
+                     String.Join(" ", r.TitleZenSeiKin, r.TitleNyukin, r.TitleChoseiKin, r.TitleKuriKin, r.TitleUriKin, r.TitleZeiKin, r.TitleKonSeiKin))
     End Sub
 End Class

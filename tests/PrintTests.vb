@@ -187,6 +187,36 @@ Public Class PrintTests
     End Sub
 
     ''' <summary>
+    ''' 印刷 in the postcard view for a print-billing customer asks the customer service first: the
+    ''' stand-in answers no print points left, so it says so, prints nothing and keeps the dialog
+    ''' open, and the main window shows the points read back.
+    ''' </summary>
+    <Fact>
+    Public Sub PrintForABillingCustomerWithoutPointsIsRefused()
+        ChooseDesigns(1, 1)
+        HagakiSeikyusho.Setting.User.Instance.ReportSetting = New ReportSetting()
+        HagakiSeikyusho.Setting.User.Instance.ReportData = MakeData(2)
+        Dim listener As Net.HttpListener = StartCustomerService()
+        Dim dialogResult As DialogResult = DialogResult.None
+        Try
+            Using menu As FrmMenu = NewMenu(), answerer As New DialogAnswerer(
+                    Function(f)
+                        If TypeOf f Is FrmPrintDialog Then AddHandler f.FormClosed, Sub() dialogResult = f.DialogResult
+                        Return Answer(f, "rdoAll", 0, 0, "rdoBoth", 1, "cmdPrint")
+                    End Function)
+                ShowStep(menu, "cmdNaviDisp")
+                Find(Of Button)(CurrentStep(menu), "cmdPrint").PerformClick()
+
+                Assert.Equal(New String() {"プリントポイント(pp)が足りません。 " & vbCrLf & "弊社オンラインストアより、ppをご購入下さい。"}, answerer.Messages.ToArray())
+                Assert.Equal(DialogResult.Cancel, dialogResult)
+                Assert.Contains("：0pp", Find(Of Windows.Forms.Label)(menu, "lblPrintPoint").Text)
+            End Using
+        Finally
+            If listener IsNot Nothing Then listener.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' The postcard view: first, previous, next, last and a typed page (clamped to the cards; text
     ''' that is no number puts the current page back) show that card on both sides.
     ''' </summary>

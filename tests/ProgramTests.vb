@@ -155,6 +155,18 @@ Friend Module ProgramTestEnv
         File.WriteAllText(Path.Combine(Application.StartupPath, "HagakiSeikyusho.ini"), text, Constant.Enc.ShiftJis)
     End Sub
 
+    ''' <summary>
+    ''' Starts the customer service stand-in; Nothing when the one scripts/start.sh started is
+    ''' already answering on the port.
+    ''' </summary>
+    Public Function StartCustomerService() As Net.HttpListener
+        Try
+            Return CustomerService.Program.Start(CustomerService.Program.DefaultPrefix)
+        Catch ex As Net.HttpListenerException
+            Return Nothing
+        End Try
+    End Function
+
     Public Const ShippedIni As String = "[UseCustom]=0" & vbCrLf & "[CustomLibraryName]=" & vbCrLf
 End Module
 
@@ -400,12 +412,7 @@ Public Class ProgramTests
 
     <Fact>
     Public Sub EverySignInIsRefusedAndTheLoginFormStays()
-        Dim listener As Net.HttpListener = Nothing
-        Try
-            listener = CustomerService.Program.Start(CustomerService.Program.DefaultPrefix)
-        Catch ex As Net.HttpListenerException
-            ' The stand-in started by scripts/start.sh is already answering on the port.
-        End Try
+        Dim listener As Net.HttpListener = StartCustomerService()
         Try
             Using login As New FrmLogin(), answerer As New DialogAnswerer()
                 login.Show()

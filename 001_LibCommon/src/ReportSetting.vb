@@ -8,6 +8,7 @@ Imports LibCommon.Constant
 ''' 定数項目は各一覧の先頭の項目で始まるので、新規の設定のままでも帳票は
 ''' (.AliasName の桁埋め文字などを) 読める。色文字列は空のまま: 印刷設定画面は
 ''' 空のとき色パターンの先頭を使い、帳票の ColorTranslator.FromHtml は空を Color.Empty にする。
+''' 見出しは印刷設定画面の初期値で始まる。
 ''' </remarks>
 <Serializable()> _
 Public Class ReportSetting
@@ -49,13 +50,13 @@ Public Class ReportSetting
     Public Property IsPrnTitleZeiKin() As Boolean
     Public Property IsPrnTitleZenSeiKin() As Boolean
     Public Property LineColorStr() As String
-    Public Property MeiTitleDate() As String
-    Public Property MeiTitleDenNo() As String
-    Public Property MeiTitleHinNm() As String
-    Public Property MeiTitleSuu() As String
-    Public Property MeiTitleTani() As String
-    Public Property MeiTitleTanka() As String
-    Public Property MeiTitleUriage() As String
+    Public Property MeiTitleDate() As String = "日付"
+    Public Property MeiTitleDenNo() As String = "伝票No"
+    Public Property MeiTitleHinNm() As String = "商品"
+    Public Property MeiTitleSuu() As String = "数量"
+    Public Property MeiTitleTani() As String = "単位"
+    Public Property MeiTitleTanka() As String = "単価"
+    Public Property MeiTitleUriage() As String = "金額"
     Public Property NaiyoAnnaiStr() As String
     Public Property NaiyoTsushinStr() As String
     Public Property PostStr() As String
@@ -63,14 +64,14 @@ Public Class ReportSetting
     Public Property SeikyuNoAlignKbn() As HorizontalTextAlignType = HorizontalTextAlignType.Left
     Public Property SeikyuNoFillCharKbn() As FillCharType = FillCharType.Space
     Public Property SeikyuNoKetaSuu() As Integer
-    Public Property TitleChoseiKin() As String
-    Public Property TitleKonSeiKin() As String
-    Public Property TitleKuriKin() As String
-    Public Property TitleNyukin() As String
-    Public Property TitleOnlyKonSeiKin() As String
-    Public Property TitleUriKin() As String
-    Public Property TitleZeiKin() As String
-    Public Property TitleZenSeiKin() As String
+    Public Property TitleChoseiKin() As String = "調整額"
+    Public Property TitleKonSeiKin() As String = "今回御請求額"
+    Public Property TitleKuriKin() As String = "繰越金額"
+    Public Property TitleNyukin() As String = "御入金額"
+    Public Property TitleOnlyKonSeiKin() As String = "今回御請求額"
+    Public Property TitleUriKin() As String = "御買上額"
+    Public Property TitleZeiKin() As String = "内消費税額"
+    Public Property TitleZenSeiKin() As String = "前回請求額"
     Public Property UsrAddr1() As String
     Public Property UsrAddr2() As String
     Public Property UsrFax() As String

@@ -436,7 +436,7 @@ Public Class FrmNaviRelation
     Private Sub SetDefaultValue()
         Dim userSetting As Setting.User = Setting.User.Instance
 
-        lblTokFile.Text = "得意先ファイル: " & userSetting.TokFilePath
+        lblTokFile.Text = "得意先ファイル: " & If(userSetting.LayoutNaiyo.RptBunruiKbn = LibCommon.Constant.RptBunruiType.DM, userSetting.TokFilePathDM, userSetting.TokFilePath)
         lblHedFile.Text = "請求ヘッダファイル: " & userSetting.HedFilePath
         lblBodyFile.Text = "請求明細ファイル: " & userSetting.BodyFilePath
 

@@ -274,7 +274,9 @@ Public Class ReportHagakiManager
                                 ' pages are cleared. In Preview mode pages accumulate until the
                                 ' loop ends. On failure the method returns before DialogResult is
                                 ' set, so the dialog stays open.
-                                If Not printRpt.Document.Print(False, True, False) Then
+                                If _isBilling Then
+                                    If Not Me.SendPrinter(printRpt, setcnt) Then Return
+                                ElseIf Not printRpt.Document.Print(False, True, False) Then
                                     MsgBox.ShowExclamation(MsgText.Default.ErrPrint)
                                     Return
                                 End If
@@ -396,7 +398,9 @@ Public Class ReportHagakiManager
 
                         Select Case e.OutputKbn
                             Case OutputEventArgs.OutputType.Print
-                                If Not prnRpt.Document.Print(False, True, False) Then
+                                If _isBilling Then
+                                    If Not Me.SendPrinter(prnRpt, setcnt) Then Return
+                                ElseIf Not prnRpt.Document.Print(False, True, False) Then
                                     MsgBox.ShowExclamation(MsgText.Default.ErrPrint)
                                     Return
                                 End If
