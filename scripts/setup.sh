@@ -7,7 +7,7 @@ export DEBIAN_FRONTEND=noninteractive
 if ! command -v mono >/dev/null || ! command -v xvfb-run >/dev/null || ! command -v cupsd >/dev/null \
    || ! dpkg -s fonts-noto-cjk fonts-ipafont-gothic fonts-ipafont-mincho printer-driver-cups-pdf >/dev/null 2>&1; then
   apt-get update -qq
-  apt-get install -y -qq mono-complete xvfb xauth fonts-noto-cjk fonts-ipafont-gothic fonts-ipafont-mincho \
+  apt-get install -y -qq mono-complete xvfb xauth fontconfig fonts-noto-cjk fonts-ipafont-gothic fonts-ipafont-mincho \
     cups printer-driver-cups-pdf >/dev/null
   fc-cache -f >/dev/null
 fi
