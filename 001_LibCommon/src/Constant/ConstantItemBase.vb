@@ -203,7 +203,9 @@ Namespace Constant
         ''' ICloneable.Clone実装
         ''' </summary>
         Private Function ICloneable_Clone() As Object Implements System.ICloneable.Clone
-            Return Me.MemberwiseClone()
+            Dim clone As New ConstantItemCollection(Of TValue)()
+            clone.AddRange(Me)
+            Return clone
         End Function
 #End Region
     End Class
