@@ -135,6 +135,9 @@ Namespace HagakiDesign
             If reader.HasValue Then
                 Me._PtnNm = reader.ReadString()
                 reader.ReadEndElement()
+            ElseIf reader.NodeType = XmlNodeType.EndElement Then
+                Me._PtnNm = String.Empty
+                reader.ReadEndElement()
             End If
             reader.ReadStartElement()
             If reader.HasValue Then
