@@ -40,6 +40,7 @@ Public Class IniFile
             Loop
             sr.Close()
         Finally
+            sr.Dispose()
             sr = Nothing
         End Try
 
