@@ -70,7 +70,7 @@ Public Class Printer
             pdevmode = GlobalLock(hdevmode)
 
             Try
-                Dim poutput As IntPtr = Marshal.AllocCoTaskMem(nsize)
+                Dim poutput As IntPtr = Marshal.AllocHGlobal(nsize)
 
                 Try
                     ' The current settings are passed in, so the dialog opens on them.
@@ -81,9 +81,10 @@ Public Class Printer
                         ' poutput is freed in the Finally right after this, so it must not be
                         ' kept.
                         printsetting.SetHdevmode(poutput)
+                        Return True
                     End If
                 Finally
-                    Marshal.FreeCoTaskMem(poutput)
+                    Marshal.FreeHGlobal(poutput)
                 End Try
             Finally
                 ' Unlock comes before free, and both run even if the dialog call throws.
