@@ -65,7 +65,7 @@ Public Class CsForm
             ' focus and block them. Nothing in this class turns it back on.
             Case &H112  'WinAPI.WM_SYSCOMMAND
                 'Maximize, Minimize, Restore を確認
-                If m.WParam.ToInt32 = &HF030 Then 'MAXIMIZE
+                If (m.WParam.ToInt32 And &HFFF0) = &HF030 Then 'MAXIMIZE
                     Me.AutoValidate = System.Windows.Forms.AutoValidate.Disable
                 End If
             Case &H10  'WinAPI.WM_CLOSE
