@@ -219,6 +219,8 @@ Public Class ReportTool
                 ' range tests see them; kanji stay wide. UCase runs first so that lowercase
                 ' letters also end up as A to Z.
                 PO_AdressTxt = StrConv(PO_AdressTxt, VbStrConv.Narrow, 0)
+                ' The katakana number marker is restored to full width so the marker test sees it.
+                PO_AdressTxt = Replace(PO_AdressTxt, "ﾉ", "ノ")
 
                 AOF = False     '私書箱がある時 True
                 AOM = False     '私書箱番号が終わった時 True
