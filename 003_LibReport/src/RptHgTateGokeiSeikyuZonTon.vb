@@ -236,8 +236,7 @@ Public Class RptHgTateGokeiSeikyuZonTon
                 picUsrMark.SizeMode = DataDynamics.ActiveReports.SizeModes.Clip
 
             End If
-            ' Image.FromFile keeps the file open for as long as the image lives.
-            picUsrMark.Image = Image.FromFile(imgFilePath)
+            picUsrMark.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(imgFilePath)))
 
             'ユーザー会社名を印影分左に移動
             'ユーザー登録番号を印影分左に移動

@@ -1972,7 +1972,7 @@ Public Class RptHgTateSeikyuM1Pt7
             Else
                 picUsrMark.SizeMode = SizeModes.Clip
             End If
-            picUsrMark.Image = Drawing.Image.FromFile(sealPath)
+            picUsrMark.Image = Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(sealPath)))
         End If
 
         '振込口座

@@ -295,7 +295,7 @@ Partial Public Class RptHgTateSeikyuM1Pt8
             End If
 
             ' 社判・ロゴ画像表示・非表示設定
-            picUsrMark.Image = System.Drawing.Image.FromFile(SealPath)
+            picUsrMark.Image = System.Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(SealPath)))
         End If
         Fields("Ginko").Value = ReportSetting.FurikomiKozaInfo
 

@@ -315,7 +315,7 @@ Partial Public Class RptHgTateSeikyuM2Pt7
             End Select
 
             ' Loaded only when the file exists; the same check earlier decided the text shift.
-            picUsrMark.Image = Image.FromFile(strImageSeal)
+            picUsrMark.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(strImageSeal)))
 
         End If
 

@@ -307,7 +307,6 @@ Public Class RptHgYokoSeikyuM1Pt7
         Me.Fields("UsrTorokuNo").Value = LibReport.ReportTool.GetDspUsrTorokuNo(ReportSetting.UsrTorokuNo)
 
         ' Mapping: Kotei uses Zoom, Waku uses Stretch, and any other value uses Clip.
-        ' Image.FromFile keeps the file open while the image is alive.
         If System.IO.File.Exists(PicFileName) = True Then
             If Me.ReportSetting.ImageSealZoomKbn = LibCommon.Constant.ImageZoomType.Kotei Then
                 Me.picUsrMark.SizeMode = DataDynamics.ActiveReports.SizeModes.Zoom
@@ -317,7 +316,7 @@ Public Class RptHgYokoSeikyuM1Pt7
                 Me.picUsrMark.SizeMode = DataDynamics.ActiveReports.SizeModes.Clip
             End If
             '自社スタンプ 
-            Me.picUsrMark.Image = System.Drawing.Image.FromFile(PicFileName)
+            Me.picUsrMark.Image = System.Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(PicFileName)))
         End If
 
         Me.Fields("Ginko").Value = ReportSetting.FurikomiKozaInfo

@@ -325,7 +325,7 @@ Partial Public Class RptHgYokoSeikyuM1Pt8
             End If
 
             '印鑑イメージのセット
-            picUsrMark.Image = System.Drawing.Image.FromFile(filePath)
+            picUsrMark.Image = System.Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(filePath)))
         End If
 
         '振込口座

@@ -317,7 +317,7 @@ Public Class RptHgYokoSeikyuM2Pt7
                         Me.picUsrMark.SizeMode = DataDynamics.ActiveReports.SizeModes.Clip
                 End Select
 
-                Me.picUsrMark.Image = Drawing.Image.FromFile(strSealPath)
+                Me.picUsrMark.Image = Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(strSealPath)))
             End If
 
             '振込先口座
