@@ -166,4 +166,15 @@ Public Class LibReportTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub LeftOutListLeavesTheCustomerBlankForARecordWithoutOne()
+        Dim ds = DsReport.CreateDumyData(2)
+        ds.Tok(0).TokNm1 = "一番目の得意先"
+        ds.Tok.RemoveTokRow(ds.Tok(1))
+        Using rpt As New RptJogaiList(ds, New ReportSetting())
+            rpt.Run()
+            Assert.Equal(1, PageTexts(rpt.Document.Pages(0)).Count(Function(t) t = "一番目の得意先"))
+        End Using
+    End Sub
+
 End Class

@@ -118,10 +118,14 @@ Public Class RptJogaiList
 
         ' 得意先情報
         If aryTok.Length > 0 Then
-            ' Only the first Tok row is used; with none, these fields are not set for this row.
+            ' Only the first Tok row is used; with none, these fields print blank for this row.
             Fields("TokCd").Value = aryTok(0).TokCd.ToString
             Fields("TokNm1").Value = aryTok(0).TokNm1.ToString
             Fields("TokNm2").Value = aryTok(0).TokNm2.ToString
+        Else
+            Fields("TokCd").Value = String.Empty
+            Fields("TokNm1").Value = String.Empty
+            Fields("TokNm2").Value = String.Empty
         End If
 
         ' 請求書No
