@@ -231,6 +231,7 @@ Public Class FrmNaviHagakiDisp
         ' The content side is rebuilt only when its viewer has no pages yet or the layout is not
         ' DM. A DM content side is built once and kept for every record.
         If viwNaiyo.Document.Pages.Count = 0 OrElse Setting.User.Instance.LayoutNaiyo.RptBunruiKbn <> RptBunruiType.DM Then
+            viwNaiyo.Document.Dispose()
             viwNaiyo.Document = rptMng.CreateReport(Setting.User.Instance.LayoutNaiyo.RptNm, Setting.User.Instance.LayoutAtena, Setting.User.Instance.LayoutNaiyo, 0).Document
         End If
 
