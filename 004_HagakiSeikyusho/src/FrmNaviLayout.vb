@@ -181,7 +181,7 @@ Public Class FrmNaviLayout
 
             Using g As Graphics = Graphics.FromImage(retImage)
                 '指定されたサイズに縮小する
-                g.FillRectangle(New SolidBrush(Color.White), 0, 0, w, h)
+                g.FillRectangle(Brushes.White, 0, 0, w, h)
 
                 'サムネイルの大きさ
                 Dim srcRatio As Double = CDbl(w) / CDbl(image.Width)
