@@ -222,6 +222,24 @@ Public Class DataStepTests
     End Sub
 
     ''' <summary>
+    ''' A saved mapping to a column the file does not have is cleared, and a required field so
+    ''' cleared is asked for before the step goes on.
+    ''' </summary>
+    <Fact>
+    Public Sub Mapping_SavedColumnPastTheFile_IsAskedFor()
+        Dim u As Setting.User = NewUser(5)
+        u.ReadSystemKbn = ReadSystemType.Other
+        u.RelationTok.TokCd.SelectField = 0
+        u.RelationTok.TokNm1.SelectField = 99
+        SelectData("Other", "CommaTxt", DataTests.Sample("dm"), ".csv")
+        Click("cmdNext")
+        Click("cmdNext")
+
+        Assert.Equal(New String() {"得意先名１の関連付けを行って下さい。"}, Messages)
+        Assert.Equal("FrmNaviRelation", StepForm().Name)
+    End Sub
+
+    ''' <summary>
     ''' A wrong file is caught by the step's own check and the step stays: an empty box, a missing
     ''' file, a file that is not text, files that do not split on the chosen separator, and a
     ''' separator that is not one character.

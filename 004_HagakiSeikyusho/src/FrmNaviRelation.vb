@@ -206,10 +206,10 @@ Public Class FrmNaviRelation
                 Else
                     Dim col As Integer = CInt(selIdx)
                     ' An index outside the table, e.g. a saved mapping against a file with fewer
-                    ' columns, is turned into -1 and shown blank. The -1 stays in the cell, so
+                    ' columns, is cleared and shown blank. The cell is left Nothing, so
                     ' EntryRelation saves it as -1.
                     If col > _tbl.Columns.Count - 1 OrElse col = -1 Then
-                        _grd(GridCol.SelectFieldIndex, RowIdx).Value = -1
+                        _grd(GridCol.SelectFieldIndex, RowIdx).Value = Nothing
                         _grd(GridCol.SelectFieldName, RowIdx).Value = Nothing
                         _grd(GridCol.Data, RowIdx).Value = Nothing
                     Else
@@ -221,9 +221,11 @@ Public Class FrmNaviRelation
                             _grd(GridCol.SelectFieldName, RowIdx).Value = _tbl.Columns(col).ColumnName
                         End If
                         ' If the shifted row index is past the end, e.g. title on and only one
-                        ' row, the data cell is not cleared and keeps its previous value.
+                        ' row, the data cell is cleared.
                         If Idx <= _tbl.Rows.Count - 1 Then
                             _grd(GridCol.Data, RowIdx).Value = _tbl.Rows(Idx).Item(col).ToString
+                        Else
+                            _grd(GridCol.Data, RowIdx).Value = Nothing
                         End If
                     End If
                 End If
