@@ -255,7 +255,7 @@ Partial Public Class FrmNaviSetting
             If Not String.IsNullOrEmpty(.LineColorStr) Then
                 Me.pnlLineColor.BackColor = System.Drawing.ColorTranslator.FromHtml(.LineColorStr)
             End If
-            If Not String.IsNullOrEmpty(.LineColorStr) Then
+            If Not String.IsNullOrEmpty(.AlternateBackColorStr) Then
                 Me.pnlAlternateBackColor.BackColor = System.Drawing.ColorTranslator.FromHtml(.AlternateBackColorStr)
             End If
 
