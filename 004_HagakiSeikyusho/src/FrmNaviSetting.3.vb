@@ -181,6 +181,17 @@ Partial Public Class FrmNaviSetting
                 End If
 
                 '----------------------------------------------
+                'ファイルがOLEでない、もしくは画像出ない場合エラー
+                '----------------------------------------------
+                If Not Constant.ReportImage.IsOleFile(txtImageZentaiPath.Text) AndAlso
+                   Not Constant.ReportImage.IsPictureFile(txtImageZentaiPath.Text) Then
+                    LibCommon.MsgBox.ShowExclamation(MsgText.Default.ErrPathExtension, "全体画像")
+                    TabControl1.SelectedTab = tpNaiyo
+                    txtImageZentaiPath.Focus()
+                    Return True
+                End If
+
+                '----------------------------------------------
                 '指定されたファイルの存在チェック
                 '----------------------------------------------
                 If Not IO.File.Exists(txtImageZentaiPath.Text) Then
