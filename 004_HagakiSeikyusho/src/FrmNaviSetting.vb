@@ -191,6 +191,10 @@ Partial Public Class FrmNaviSetting
         ' The type looked for is the assembly's simple name plus ".Main"; for example, an assembly
         ' named Foo must contain Foo.Main.
         t = asm.GetType(asm.GetName().Name & ".Main")
+        If t Is Nothing Then
+            MsgBox.ShowErr(path & "に" & asm.GetName().Name & ".Mainが見つかりません。")
+            Exit Sub
+        End If
 
         'Mainクラスのインスタンスを作成
         Dim param0() As Object = Nothing
