@@ -47,16 +47,16 @@ Namespace Relation
             Add(New RelationItem("ShoZeiKazeiFlg", "消費税課税区分", False, False, -1, -1, -1))
 
             ' The Custom block runs from index 17 (Custom1) to index 26 (Custom10).
-            Add(New RelationItem("Custom1", "予備１", False, False, False, -1, 1, -1))
-            Add(New RelationItem("Custom2", "予備２", False, False, False, -1, 1, -1))
-            Add(New RelationItem("Custom3", "予備３", False, False, False, -1, 1, -1))
-            Add(New RelationItem("Custom4", "予備４", False, False, False, -1, 1, -1))
-            Add(New RelationItem("Custom5", "予備５", False, False, False, -1, 1, -1))
-            Add(New RelationItem("Custom6", "予備６", False, False, False, -1, 1, -1))
-            Add(New RelationItem("Custom7", "予備７", False, False, False, -1, 1, -1))
-            Add(New RelationItem("Custom8", "予備８", False, False, False, -1, 1, -1))
-            Add(New RelationItem("Custom9", "予備９", False, False, False, -1, 1, -1))
-            Add(New RelationItem("Custom10", "予備１０", False, False, False, -1, 1, -1))
+            Add(New RelationItem("Custom1", "予備１", False, False, False, -1, -1, -1))
+            Add(New RelationItem("Custom2", "予備２", False, False, False, -1, -1, -1))
+            Add(New RelationItem("Custom3", "予備３", False, False, False, -1, -1, -1))
+            Add(New RelationItem("Custom4", "予備４", False, False, False, -1, -1, -1))
+            Add(New RelationItem("Custom5", "予備５", False, False, False, -1, -1, -1))
+            Add(New RelationItem("Custom6", "予備６", False, False, False, -1, -1, -1))
+            Add(New RelationItem("Custom7", "予備７", False, False, False, -1, -1, -1))
+            Add(New RelationItem("Custom8", "予備８", False, False, False, -1, -1, -1))
+            Add(New RelationItem("Custom9", "予備９", False, False, False, -1, -1, -1))
+            Add(New RelationItem("Custom10", "予備１０", False, False, False, -1, -1, -1))
         End Sub
 
         ''' <summary>

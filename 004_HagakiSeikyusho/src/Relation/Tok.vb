@@ -35,18 +35,18 @@ Namespace Relation
             ' third False), so they start hidden.
             Add(New RelationItem("FurikomiKozaInfo", "振込先口座情報", False, False, False, -1, 1, -1))
 
-            ' Custom items default to Bugyo column 1 and to -1 in Yayoi and PCA. Their Visible and
+            ' Custom items have no default column in any package. Their Visible and
             ' DispName are restored from saved settings only when custom fields are enabled.
-            Add(New RelationItem("Custom1", "予備１", False, False, False, -1, 1, -1))
-            Add(New RelationItem("Custom2", "予備２", False, False, False, -1, 1, -1))
-            Add(New RelationItem("Custom3", "予備３", False, False, False, -1, 1, -1))
-            Add(New RelationItem("Custom4", "予備４", False, False, False, -1, 1, -1))
-            Add(New RelationItem("Custom5", "予備５", False, False, False, -1, 1, -1))
-            Add(New RelationItem("Custom6", "予備６", False, False, False, -1, 1, -1))
-            Add(New RelationItem("Custom7", "予備７", False, False, False, -1, 1, -1))
-            Add(New RelationItem("Custom8", "予備８", False, False, False, -1, 1, -1))
-            Add(New RelationItem("Custom9", "予備９", False, False, False, -1, 1, -1))
-            Add(New RelationItem("Custom10", "予備１０", False, False, False, -1, 1, -1))
+            Add(New RelationItem("Custom1", "予備１", False, False, False, -1, -1, -1))
+            Add(New RelationItem("Custom2", "予備２", False, False, False, -1, -1, -1))
+            Add(New RelationItem("Custom3", "予備３", False, False, False, -1, -1, -1))
+            Add(New RelationItem("Custom4", "予備４", False, False, False, -1, -1, -1))
+            Add(New RelationItem("Custom5", "予備５", False, False, False, -1, -1, -1))
+            Add(New RelationItem("Custom6", "予備６", False, False, False, -1, -1, -1))
+            Add(New RelationItem("Custom7", "予備７", False, False, False, -1, -1, -1))
+            Add(New RelationItem("Custom8", "予備８", False, False, False, -1, -1, -1))
+            Add(New RelationItem("Custom9", "予備９", False, False, False, -1, -1, -1))
+            Add(New RelationItem("Custom10", "予備１０", False, False, False, -1, -1, -1))
         End Sub
 
         ''' <summary>
