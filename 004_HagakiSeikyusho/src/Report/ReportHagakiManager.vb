@@ -329,6 +329,10 @@ Public Class ReportHagakiManager
                     Dim dmFlg As Boolean = False
                     Dim i As Integer = e.PrinterSettings.PrintStartIndex
                     While i <= e.PrinterSettings.PrintEndIndex
+                        If _isTestPrint AndAlso i > e.PrinterSettings.PrintStartIndex Then
+                            '試し印刷の場合は1枚のみ印刷
+                            Exit While
+                        End If
 
 
                         Dim setcnt As Integer = 0
