@@ -36,23 +36,24 @@ Public Class ReportManager
     Private Sub Output(ByVal e As OutputEventArgs)
         Dim dsJogaiCstm As LibCommon.Report.DsReport = DirectCast(Me._args(0), LibCommon.Report.DsReport)
         Dim rptSetting As LibCommon.ReportSetting = DirectCast(Me._args(1), LibCommon.ReportSetting)
-        Dim rpt As DataDynamics.ActiveReports.ActiveReport = New LibReport.RptJogaiList(dsJogaiCstm, rptSetting)
-        Me.SetReportSetting(rpt, e.PrinterSettings)
-        rpt.Document.Name = My.Application.Info.Title
-        rpt.Run()
+        Using rpt As DataDynamics.ActiveReports.ActiveReport = New LibReport.RptJogaiList(dsJogaiCstm, rptSetting)
+            Me.SetReportSetting(rpt, e.PrinterSettings)
+            rpt.Document.Name = My.Application.Info.Title
+            rpt.Run()
 
-        Select Case e.OutputKbn
-            Case OutputEventArgs.OutputType.Print
-                rpt.Document.Print(False, True, False)
-            Case OutputEventArgs.OutputType.Preview
-                Using frm As New LibReport.FrmPreview(rpt)
-                    frm.ShowDialog()
-                End Using
-            Case OutputEventArgs.OutputType.File
-                Throw New NotSupportedException("除外リストのファイル出力はサポートしていません。")
-        End Select
+            Select Case e.OutputKbn
+                Case OutputEventArgs.OutputType.Print
+                    rpt.Document.Print(False, True, False)
+                Case OutputEventArgs.OutputType.Preview
+                    Using frm As New LibReport.FrmPreview(rpt)
+                        frm.ShowDialog()
+                    End Using
+                Case OutputEventArgs.OutputType.File
+                    Throw New NotSupportedException("除外リストのファイル出力はサポートしていません。")
+            End Select
 
-        e.PrintDialog.DialogResult = Windows.Forms.DialogResult.OK
+            e.PrintDialog.DialogResult = Windows.Forms.DialogResult.OK
+        End Using
     End Sub
 
 End Class
