@@ -1,4 +1,0 @@
-Partial Class FrmNaviSetting
-    Inherits LibControl.CsForm
-
-End Class
