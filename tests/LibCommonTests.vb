@@ -174,6 +174,7 @@ Public Class NumberTests
     <InlineData("-1234.5", "-1,234.5")>
     <InlineData("-0.5", "-0.5")>
     <InlineData("-3", "-3")>
+    <InlineData("1.12345678901", "1.12345678901")>
     Public Sub FormatInteger(ByVal value As String, ByVal expected As String)
         Assert.Equal(expected, Tool.Number.FormatInteger(Decimal.Parse(value, CultureInfo.InvariantCulture)))
     End Sub
@@ -181,6 +182,14 @@ Public Class NumberTests
     <Fact>
     Public Sub FormatIntegerOutsideInt32Throws()
         Assert.Throws(Of OverflowException)(Function() Tool.Number.FormatInteger(3000000000D))
+    End Sub
+
+    ''' <summary>Round-up is a ceiling at the kept precision, symmetric about zero.</summary>
+    <Theory>
+    <InlineData("1.01", 0, "2")>
+    <InlineData("1.2", 1, "1.2")>
+    Public Sub ToRoundUp(ByVal value As String, ByVal digits As Integer, ByVal expected As String)
+        Assert.Equal(Decimal.Parse(expected, CultureInfo.InvariantCulture), Tool.Number.ToRoundUp(Decimal.Parse(value, CultureInfo.InvariantCulture), digits))
     End Sub
 End Class
 

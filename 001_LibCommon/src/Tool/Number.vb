@@ -60,7 +60,7 @@ Public MustInherit Class Number
 
             ' An all-zero fraction is dropped, e.g. "12.00" becomes "12"; otherwise the fraction
             ' is kept as written, e.g. 1234.5 becomes "1,234.5".
-            If CType(arBuff(1), Integer) = 0 Then
+            If CType(arBuff(1), Decimal) = 0 Then
                 sReturn = Integer.Parse(arBuff(0)).ToString("#,##0")
             Else
                 sReturn = If(arBuff(0).StartsWith("-"), "-", "") & Integer.Parse(arBuff(0).TrimStart("-"c)).ToString("#,##0") & "." & arBuff(1)
@@ -83,7 +83,7 @@ Public MustInherit Class Number
         dValue = System.Math.Abs(dValue)
         ' iDigits is the number of decimal places kept, e.g. 2 scales by 100.
         ToRoundUp_ = System.Math.Pow(10, iDigits)
-        dValue = CDec(System.Math.Floor(dValue * ToRoundUp_ + 0.9)) / ToRoundUp_
+        dValue = System.Math.Ceiling(dValue * ToRoundUp_) / ToRoundUp_
         If (bMinus) Then ToRoundUp = dValue * -1 Else ToRoundUp = dValue
     End Function
 
