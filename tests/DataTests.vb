@@ -381,16 +381,29 @@ Public Class DataTests
     ''' </summary>
     <Fact>
     Public Sub Bugyo_WarekiAndWesternDatesInOneFile()
-        For Each name As String In New String() {"tok", "hed", "body"}
-            Dim rows As String() = IO.File.ReadAllLines(Sample("bugyo", name & ".csv"), Constant.Enc.ShiftJis)
-            If name = "body" Then rows(5) = rows(5).Replace("""2024/04/03""", """R06/04/03""")
-            IO.File.WriteAllLines(Path.Combine(_tmp, name & ".csv"), rows, Constant.Enc.ShiftJis)
-        Next
-        Dim ds As LibCommon.Report.DsReport = Build(Prepare(ReadSystemType.Bugyo, 1, _tmp, ".csv"))
+        Dim ds As LibCommon.Report.DsReport = Build(Prepare(ReadSystemType.Bugyo, 1, BugyoVariant("""2024/04/03""", """R06/04/03"""), ".csv"))
 
         Assert.Equal("", ds.Hed(0).ErrorContent)
         Assert.Equal(New String() {"1|2024/04/03", "1|2024/04/03"}, Lines(ds.Body, "KeyNo,DenDate").Take(2).ToArray())
     End Sub
+
+    ''' <summary>A sales line whose amount is not a number is an error on its card, not a failed run.</summary>
+    <Fact>
+    Public Sub Bugyo_SalesAmountNotANumber_IsAnError()
+        Dim ds As LibCommon.Report.DsReport = Build(Prepare(ReadSystemType.Bugyo, 1, BugyoVariant(",20000,", ",二万,"), ".csv"))
+
+        Assert.Equal("請求明細情報の金額が数値に変換できません。", ds.Hed(0).ErrorContent)
+    End Sub
+
+    ''' <summary>Copies the Bugyo sample to the temp folder with text replaced in its first detail line.</summary>
+    Private Function BugyoVariant(ByVal oldText As String, ByVal newText As String) As String
+        For Each name As String In New String() {"tok", "hed", "body"}
+            Dim rows As String() = IO.File.ReadAllLines(Sample("bugyo", name & ".csv"), Constant.Enc.ShiftJis)
+            If name = "body" Then rows(5) = rows(5).Replace(oldText, newText)
+            IO.File.WriteAllLines(Path.Combine(_tmp, name & ".csv"), rows, Constant.Enc.ShiftJis)
+        Next
+        Return _tmp
+    End Function
 
 #End Region
 

@@ -2442,7 +2442,7 @@ Namespace Setting
                                         ' mapped cell "0" and column 23 "500" give MeiKin 500.
                                         tmp = drBodys(bodyCnt)(_RelationBody.MeiKin.SelectField).ToString()
 
-                                        If String.IsNullOrEmpty(tmp) OrElse CInt(tmp) = 0 Then
+                                        If String.IsNullOrEmpty(tmp) OrElse (Decimal.TryParse(tmp, dec) AndAlso dec = 0) Then
                                             tmp = drBodys(bodyCnt)(23).ToString()
                                         End If
                                     End If
