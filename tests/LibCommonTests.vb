@@ -184,7 +184,7 @@ Public Class NumberTests
         Assert.Throws(Of OverflowException)(Function() Tool.Number.FormatInteger(3000000000D))
     End Sub
 
-    ''' <summary>Round-up is a ceiling at the kept precision, symmetric about zero.</summary>
+    ''' <summary>Round-up is a ceiling at the kept precision.</summary>
     <Theory>
     <InlineData("1.01", 0, "2")>
     <InlineData("1.2", 1, "1.2")>
